@@ -1,0 +1,8 @@
+Partial Public Class VETH
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows フォーム デザイナで生成されたコード "
+
+#End Region
+
+End Class
