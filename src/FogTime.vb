@@ -93,7 +93,7 @@ Public Class FogTime
         If Sn = Sf Then
             MsgBox("細霧噴霧量とノズルからの噴霧量が同量のため、連続噴霧となります", MsgBoxStyle.Information)
         End If
-        Cnt = 3600 / (T2 + N)
+        Cnt = 3600 / (Tt + N)
         N = Format(N, "0")
         Cnt = Format(Cnt, "0.0")
         TextBox3.Text = TextBox3.Text & "噴霧時間 " & Tt & "秒" & vbCrLf & "停止時間 " & N & "秒" & vbCrLf & vbCrLf & "1時間の噴霧回数 " & Cnt & "回" & vbCrLf

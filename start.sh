@@ -1,0 +1,16 @@
+#!/bin/bash
+# Builds VETHCHART and starts it in its own folder, on $DISPLAY or, where there is none, under
+# Xvfb with openbox on display :90.
+set -e
+cd "$(dirname "$0")"
+dotnet build src/VETHCHART.vbproj -c Release
+export MONO_MWF_SCALING=disable MONO_IOMAP=all
+if [ -z "$DISPLAY" ]; then
+    export DISPLAY=:90
+    Xvfb $DISPLAY -screen 0 1280x1024x24 -nolisten tcp &
+    sleep 2
+    openbox &
+    sleep 1
+fi
+cd src/bin/Release/net48
+exec mono VETHCHART.exe

@@ -1,0 +1,107 @@
+Imports System.Collections.Generic
+Imports System.IO
+Imports System.Linq
+Imports System.Reflection
+
+''' <summary>
+''' Each test works in a folder of its own holding the shipped .ini files, since every form reads
+''' and writes them in the working directory, and closes the forms it opened.
+''' </summary>
+<Apartment(Threading.ApartmentState.STA)>
+Public MustInherit Class FormTest
+    Private folder As String
+
+    <SetUp>
+    Public Sub MakeFolder()
+        folder = Path.Combine(Path.GetTempPath(), "vethchart-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        For Each ini As String In Directory.GetFiles(TestContext.CurrentContext.TestDirectory, "*.ini")
+            File.Copy(ini, Path.Combine(folder, Path.GetFileName(ini)))
+        Next
+        Environment.CurrentDirectory = folder
+    End Sub
+
+    <TearDown>
+    Public Sub CloseForms()
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Close()
+        Next
+        Environment.CurrentDirectory = TestContext.CurrentContext.TestDirectory
+        Directory.Delete(folder, True)
+    End Sub
+
+    ''' <summary>Shows MainForm and clicks one of its buttons, as a user starts a job.</summary>
+    Protected Function Open(Of T As Form)(ByVal click As Func(Of VETHCHART.MainForm, Button)) As T
+        Dim main As New VETHCHART.MainForm
+        main.Show()
+        click(main).PerformClick()
+        Application.DoEvents()
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>Runs the action, answering each message box it shows; returns their texts.</summary>
+    Protected Function Messages(ByVal action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                    texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
+                    box.Close()
+                Next
+            End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+        Return texts
+    End Function
+
+    ''' <summary>Runs the action, answering the file dialog it shows with the given file.</summary>
+    Protected Shared Sub Choose(ByVal dialog As FileDialog, ByVal file As String, ByVal action As Action)
+        Dim field = Function(name As String)
+                        Dim type As Type = dialog.GetType()
+                        While type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance) Is Nothing
+                            type = type.BaseType
+                        End While
+                        Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+                    End Function
+        dialog.InitialDirectory = Environment.CurrentDirectory
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick,
+            Sub()
+                If CType(field("form"), Form).Visible Then
+                    timer.Stop()
+                    CType(field("fileNameComboBox"), ComboBox).Text = Path.GetFullPath(file)
+                    CType(field("openSaveButton"), Button).PerformClick()
+                End If
+            End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Lets queued window messages and SendKeys through.</summary>
+    Protected Shared Sub Pump(Optional ByVal milliseconds As Integer = 300)
+        Dim until As Date = Date.Now.AddMilliseconds(milliseconds)
+        While Date.Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+    Protected Shared Function Lines(ByVal file As String) As String()
+        Return IO.File.ReadAllLines(file)
+    End Function
+
+    Protected Shared Sub Fill(ByVal ParamArray pairs() As Object)
+        For k As Integer = 0 To pairs.Length - 1 Step 2
+            CType(pairs(k), Control).Text = CStr(pairs(k + 1))
+        Next
+    End Sub
+End Class

@@ -1,0 +1,52 @@
+Imports System.IO
+Imports System.Linq
+Imports VETHCHART
+
+Public Class MainFormTests
+    Inherits FormTest
+
+    <Test>
+    Public Sub TopMostIsReadFromDataIniAndWrittenBackOnClose()
+        File.WriteAllText("DATA.ini", "0" & vbCrLf)
+        Dim main As New MainForm
+        main.Show()
+        Assert.That(main.CheckBox1.Checked And main.TopMost)
+
+        main.CheckBox1.Checked = False
+        Assert.That(main.TopMost, [Is].False)
+        main.Close()
+        Assert.That(Lines("DATA.ini"), [Is].EqualTo({"1"}))
+    End Sub
+
+    <Test>
+    Public Sub ButtonsOpenVentFogAndVethWithTheLegendBesideTheCharts()
+        Dim main As New MainForm
+        main.Show()
+        main.Button4.PerformClick()
+        Assert.That(Application.OpenForms.OfType(Of Vent)().Count(), [Is].EqualTo(1))
+        Assert.That(Application.OpenForms.OfType(Of legend)().Count(), [Is].EqualTo(0))
+        main.Button1.PerformClick()
+        main.VETH.PerformClick()
+        Assert.That(Application.OpenForms.OfType(Of Fog)().Count(), [Is].EqualTo(1))
+        Assert.That(Application.OpenForms.OfType(Of VETHCHART.VETH)().Count(), [Is].EqualTo(1))
+        Assert.That(Application.OpenForms.OfType(Of legend)().Count(), [Is].EqualTo(2))
+    End Sub
+
+    <Test>
+    Public Sub LegendTakesItsTopMostFlagFromLegendIniAndKeepsIt()
+        File.WriteAllText("legend.ini", "1" & vbCrLf)
+        Dim main = New MainForm
+        main.Show()
+        main.Button1.PerformClick()
+        Dim shown As legend = Application.OpenForms.OfType(Of legend)().Single()
+        Assert.That(shown.CheckBox1.Checked Or shown.TopMost, [Is].False)
+        shown.CheckBox1.Checked = True
+        shown.Close()
+        Assert.That(Lines("legend.ini"), [Is].EqualTo({"0"}))
+
+        ' Fog's 簡易説明の表示 sets the flag before it opens the legend.
+        File.WriteAllText("legend.ini", "1" & vbCrLf)
+        Application.OpenForms.OfType(Of Fog)().Single().MenuItem18.PerformClick()
+        Assert.That(Application.OpenForms.OfType(Of legend)().Single().TopMost)
+    End Sub
+End Class
