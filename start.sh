@@ -5,6 +5,9 @@ set -e
 cd "$(dirname "$0")"
 dotnet build src/VETHCHART.vbproj -c Release
 export MONO_MWF_SCALING=disable MONO_IOMAP=all
+if [ "$(id -u)" = 0 ] && ! pgrep -x cupsd > /dev/null; then
+    cupsd
+fi
 if [ -z "$DISPLAY" ]; then
     export DISPLAY=:90
     Xvfb $DISPLAY -screen 0 1280x1024x24 -nolisten tcp &

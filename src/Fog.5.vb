@@ -478,10 +478,8 @@ Partial Public Class Fog
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Dim Judge3 As Boolean = True
-        ' The chart image is passed through the clipboard, so printing replaces whatever the user
-        ' had copied.
-        MSChart1.EditCopy()
-        Dim bmp As Object = Clipboard.GetDataObject.GetData(DataFormats.Bitmap)
+        Dim bmp As New Bitmap(MSChart1.Width, MSChart1.Height)
+        MSChart1.DrawToBitmap(bmp, MSChart1.ClientRectangle)
         ' The chart sits at the top. Below it are three columns at x = 100, 320 and 560, with
         ' titles at y = 520 and values at y = 545.
         e.Graphics.DrawImage(bmp, 120, 100)

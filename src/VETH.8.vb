@@ -48,10 +48,8 @@ Partial Public Class VETH
         Dim 外湿値 As Object = 外湿.Text
         外相湿値 = 外相湿.Text
 
-        ' EditCopy puts the chart on the clipboard as a bitmap, which is then read back, so every
-        ' printed page replaces whatever the user had copied.
-        MSChart1.EditCopy()
-        庭園温度 = Clipboard.GetDataObject.GetData(System.Windows.Forms.DataFormats.Bitmap)
+        庭園温度 = New Bitmap(MSChart1.Width, MSChart1.Height)
+        MSChart1.DrawToBitmap(庭園温度, MSChart1.ClientRectangle)
         e.Graphics.DrawImage(庭園温度, 100, 100)
         Dim fontMincho As New Font("MS 明朝", 10)
         Dim font20 As New Font("MS ゴシック", 14)
@@ -74,8 +72,8 @@ Partial Public Class VETH
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         Try
-            ' The preview builds its pages through PrintDocument1_PrintPage, so chart and
-            ' clipboard errors also show up here as the printer message.
+            ' The preview builds its pages through PrintDocument1_PrintPage, so chart errors also
+            ' show up here as the printer message.
             PrintPreviewDialog1.ShowDialog()
         Catch ex As Exception
             MsgBox("印刷プレビューのためのドキュメントをロード中にエラーが発生しました。" & ControlChars.CrLf & "プリンタが接続されているか確認してください。", MsgBoxStyle.Critical)

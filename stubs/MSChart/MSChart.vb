@@ -185,14 +185,6 @@ Namespace AxMSChart20Lib
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
-        ''' <summary>Puts the chart's picture on the clipboard.</summary>
-        Public Sub EditCopy()
-            Using picture As New Bitmap(Width, Height)
-                DrawToBitmap(picture, ClientRectangle)
-                Clipboard.SetImage(picture)
-            End Using
-        End Sub
-
         ' In a 2D XY chart column c (odd) holds the X and column c + 1 the Y of series c.
         Private Function ShownSeries() As List(Of Integer)
             Dim shown As New List(Of Integer)

@@ -52,6 +52,16 @@ Public Class FogTests
     End Sub
 
     <Test>
+    Public Sub PrintedPageHoldsTheChart()
+        Dim fg As Fog = OpenFog()
+        Assert.That(BluePixels(fg.PrintDocument1), [Is].EqualTo(0))
+        fg.Button1.PerformClick()
+        Fill(fg.設定気温, 31, fg.蒸発比率, "0.80")
+        fg.Button4.PerformClick()
+        Assert.That(BluePixels(fg.PrintDocument1), [Is].GreaterThan(100))
+    End Sub
+
+    <Test>
     Public Sub SprayAmountRejectsATargetOutOfReach()
         Dim fg As Fog = OpenFog()
         fg.Button1.PerformClick()

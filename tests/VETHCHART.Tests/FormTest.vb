@@ -95,6 +95,22 @@ Public MustInherit Class FormTest
         End While
     End Sub
 
+    ''' <summary>Counts the pixels in the blue of the charts' first series on the first printed page.</summary>
+    Protected Shared Function BluePixels(ByVal document As Drawing.Printing.PrintDocument) As Integer
+        Dim preview As New Drawing.Printing.PreviewPrintController
+        document.PrintController = preview
+        document.Print()
+        Dim page As Drawing.Bitmap = CType(preview.GetPreviewPageInfo()(0).Image, Drawing.Bitmap)
+        Dim count As Integer = 0
+        For x As Integer = 0 To page.Width - 1 Step 2
+            For y As Integer = 0 To page.Height \ 2 Step 2
+                Dim c As Drawing.Color = page.GetPixel(x, y)
+                If c.B > 200 AndAlso c.R < 100 AndAlso c.G < 100 Then count += 1
+            Next
+        Next
+        Return count
+    End Function
+
     Protected Shared Function Lines(ByVal file As String) As String()
         Return IO.File.ReadAllLines(file)
     End Function

@@ -36,6 +36,13 @@ Public Class VETHTests
     End Sub
 
     <Test>
+    Public Sub PrintedPageHoldsTheChart()
+        Dim chart As VETHCHART.VETH = OpenVeth()
+        chart.Button1.PerformClick()
+        Assert.That(BluePixels(chart.PrintDocument1), [Is].GreaterThan(100))
+    End Sub
+
+    <Test>
     Public Sub GraphRejectsBadInputAndKeepsTheResults()
         Dim chart As VETHCHART.VETH = OpenVeth()
         chart.Button1.PerformClick()
