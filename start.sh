@@ -4,7 +4,7 @@
 set -e
 cd "$(dirname "$0")"
 dotnet build src/VETHCHART.vbproj -c Release
-export MONO_MWF_SCALING=disable MONO_IOMAP=all
+export MONO_MWF_SCALING=disable MONO_IOMAP=all MONO_HELP_VIEWER=xchm
 if [ "$(id -u)" = 0 ] && ! pgrep -x cupsd > /dev/null; then
     cupsd
 fi

@@ -6,7 +6,7 @@ cd "$(dirname "$0")/.."
 if [ "$(id -u)" = 0 ]; then
     apt-get update
     DEBIAN_FRONTEND=noninteractive apt-get install -y mono-runtime libmono-system-windows-forms4.0-cil \
-        libmono-system-runtime4.0-cil xvfb openbox fonts-droid-fallback cups cups-bsd printer-driver-cups-pdf
+        libmono-system-runtime4.0-cil xvfb openbox fonts-droid-fallback cups cups-bsd printer-driver-cups-pdf fp-utils xchm
     # The printer's stand-in: a CUPS queue that writes PDF files to $HOME/PDF.
     pgrep -x cupsd > /dev/null || cupsd
     sleep 1

@@ -4,8 +4,8 @@ Imports System.Linq
 Imports System.Reflection
 
 ''' <summary>
-''' Each test works in a folder of its own holding the shipped .ini files, since every form reads
-''' and writes them in the working directory, and closes the forms it opened.
+''' Each test works in a folder of its own holding the shipped .ini and help files, since every
+''' form reads and writes its .ini in the working directory, and closes the forms it opened.
 ''' </summary>
 <Apartment(Threading.ApartmentState.STA)>
 Public MustInherit Class FormTest
@@ -15,8 +15,8 @@ Public MustInherit Class FormTest
     Public Sub MakeFolder()
         folder = Path.Combine(Path.GetTempPath(), "vethchart-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
-        For Each ini As String In Directory.GetFiles(TestContext.CurrentContext.TestDirectory, "*.ini")
-            File.Copy(ini, Path.Combine(folder, Path.GetFileName(ini)))
+        For Each shipped As String In Directory.GetFiles(TestContext.CurrentContext.TestDirectory)
+            If {".ini", ".chm"}.Contains(Path.GetExtension(shipped).ToLower()) Then File.Copy(shipped, Path.Combine(folder, Path.GetFileName(shipped)))
         Next
         Environment.CurrentDirectory = folder
     End Sub

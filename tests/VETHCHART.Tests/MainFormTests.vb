@@ -33,6 +33,31 @@ Public Class MainFormTests
     End Sub
 
     <Test>
+    Public Sub HelpHandsTheViewerTheHelpFile()
+        File.WriteAllText("viewer.sh", "#!/bin/sh" & vbLf & "echo ""$1"" >> viewer.log" & vbLf)
+        Process.Start("chmod", "+x viewer.sh").WaitForExit()
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Path.GetFullPath("viewer.sh"))
+        Try
+            Dim main As New MainForm
+            main.Show()
+            main.Button2.PerformClick()
+            main.VETH.PerformClick()
+            Application.OpenForms.OfType(Of VETHCHART.VETH)().Single().MenuItem10.PerformClick()
+            main.Button1.PerformClick()
+            Application.OpenForms.OfType(Of Fog)().Single().MenuItem21.PerformClick()
+            Dim until As Date = Date.Now.AddSeconds(10)
+            While Date.Now < until AndAlso (Not File.Exists("viewer.log") OrElse Lines("viewer.log").Length < 3)
+                Threading.Thread.Sleep(100)
+            End While
+        Finally
+            Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Nothing)
+        End Try
+        Dim shown As String() = Lines("viewer.log")
+        Assert.That(shown.Select(Function(f) Path.GetFileName(f)), [Is].EquivalentTo({"VETHCHARTヘルプ.chm", "細霧冷房運転支援ソフト　ヘルプ.CHM", "細霧冷房運転支援ソフト　ヘルプ.CHM"}))
+        Assert.That(shown.All(Function(f) File.Exists(f)))
+    End Sub
+
+    <Test>
     Public Sub LegendTakesItsTopMostFlagFromLegendIniAndKeepsIt()
         File.WriteAllText("legend.ini", "1" & vbCrLf)
         Dim main = New MainForm
