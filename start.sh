@@ -16,4 +16,7 @@ if [ -z "$DISPLAY" ]; then
     sleep 1
 fi
 cd src/bin/Release/net48
-exec mono VETHCHART.exe
+# Mono names another running copy after the runtime's file, so the runtime runs here under the
+# program's name, and MainForm's 二重起動 check sees a second copy.
+[ -x VETHCHART ] || cp "$(readlink -f "$(command -v mono)")" VETHCHART
+exec ./VETHCHART VETHCHART.exe
