@@ -11,12 +11,6 @@ Public Class FogTests
         Return fg
     End Function
 
-    Private Shared Function Data(ByVal fg As Fog, ByVal row As Integer, ByVal column As Integer) As Double
-        fg.MSChart1.Row = row
-        fg.MSChart1.Column = column
-        Return fg.MSChart1.Data
-    End Function
-
     <Test>
     Public Sub GraphShowsTheCurveThePointsAndTheResults()
         Dim fg As Fog = OpenFog()
@@ -27,9 +21,9 @@ Public Class FogTests
         Dim chart = fg.MSChart1
         Assert.That({chart.RowCount, chart.ColumnCount}, [Is].EqualTo({200, 8}))
         Assert.That(chart.Plot.SeriesCollection(1).LegendText, [Is].EqualTo("換気率  2.1"))
-        Assert.That({Data(fg, 1, 1), Data(fg, 1, 2), Data(fg, 10, 1), Data(fg, 10, 2)},
+        Assert.That({Data(fg.MSChart1, 1, 1), Data(fg.MSChart1, 1, 2), Data(fg.MSChart1, 10, 1), Data(fg.MSChart1, 10, 2)},
                     [Is].EqualTo({31.234, 38.708, 60.739, 31.288}).Within(0.001))
-        Assert.That({Data(fg, 200, 3), Data(fg, 200, 4), Data(fg, 5, 5), Data(fg, 5, 6)},
+        Assert.That({Data(fg.MSChart1, 200, 3), Data(fg.MSChart1, 200, 4), Data(fg.MSChart1, 5, 5), Data(fg.MSChart1, 5, 6)},
                     [Is].EqualTo({49.6, 30, 52.3, 33}).Within(0.05))
         Assert.That(chart.Plot.SeriesCollection(7).Position.Excluded)
         ' The X axis starts at the multiple of 5 below the first curve point.
@@ -48,7 +42,7 @@ Public Class FogTests
                     [Is].EqualTo({"10.3 g/m^2/min", "2.4 g/m^2/min", "3.0 g/m^2/min"}))
         Assert.That(Module1.AIN, [Is].EqualTo(3.0))
         Assert.That(fg.MSChart1.Plot.SeriesCollection(7).Position.Excluded, [Is].False)
-        Assert.That({Data(fg, 1, 7), Data(fg, 200, 8)}, [Is].EqualTo({62.278, 31}).Within(0.001))
+        Assert.That({Data(fg.MSChart1, 1, 7), Data(fg.MSChart1, 200, 8)}, [Is].EqualTo({62.278, 31}).Within(0.001))
     End Sub
 
     <Test>

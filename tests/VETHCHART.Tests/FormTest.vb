@@ -42,20 +42,13 @@ Public MustInherit Class FormTest
     ''' <summary>Runs the action, answering each message box it shows; returns their texts.</summary>
     Protected Function Messages(ByVal action As Action) As List(Of String)
         Dim texts As New List(Of String)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
+        WhileTicking(action,
             Sub()
                 For Each box As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
                     texts.Add(CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box)))
                     box.Close()
                 Next
-            End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Dispose()
-        End Try
+            End Sub)
         Return texts
     End Function
 
@@ -69,15 +62,21 @@ Public MustInherit Class FormTest
                         Return type.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
                     End Function
         dialog.InitialDirectory = Environment.CurrentDirectory
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
+        Dim answered As Boolean = False
+        WhileTicking(action,
             Sub()
-                If CType(field("form"), Form).Visible Then
-                    timer.Stop()
+                If Not answered AndAlso CType(field("form"), Form).Visible Then
+                    answered = True
                     CType(field("fileNameComboBox"), ComboBox).Text = Path.GetFullPath(file)
                     CType(field("openSaveButton"), Button).PerformClick()
                 End If
-            End Sub
+            End Sub)
+    End Sub
+
+    ' A modal window runs its own message loop, in which the timer still ticks.
+    Private Shared Sub WhileTicking(ByVal action As Action, ByVal tick As Action)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub() tick()
         timer.Start()
         Try
             action()
@@ -85,6 +84,13 @@ Public MustInherit Class FormTest
             timer.Dispose()
         End Try
     End Sub
+
+    ''' <summary>The chart's value at row, column.</summary>
+    Protected Shared Function Data(ByVal chart As AxMSChart20Lib.AxMSChart, ByVal row As Integer, ByVal column As Integer) As Double
+        chart.Row = row
+        chart.Column = column
+        Return chart.Data
+    End Function
 
     ''' <summary>Lets queued window messages and SendKeys through.</summary>
     Protected Shared Sub Pump(Optional ByVal milliseconds As Integer = 300)

@@ -11,12 +11,6 @@ Public Class VETHTests
         Return chart
     End Function
 
-    Private Shared Function Data(ByVal chart As VETHCHART.VETH, ByVal row As Integer, ByVal column As Integer) As Double
-        chart.MSChart1.Row = row
-        chart.MSChart1.Column = column
-        Return chart.MSChart1.Data
-    End Function
-
     <Test>
     Public Sub GraphShowsOutsideAirFourCurvesAndTheListing()
         Dim chart As VETHCHART.VETH = OpenVeth()
@@ -30,7 +24,7 @@ Public Class VETHTests
         Assert.That(listing.Count(Function(l) l = ""), [Is].EqualTo(5))
         Assert.That({chart.MSChart1.RowCount, chart.MSChart1.ColumnCount}, [Is].EqualTo({200, 10}))
         Assert.That(chart.MSChart1.Plot.SeriesCollection(7).LegendText, [Is].EqualTo("換気率  4.0"))
-        Assert.That({Data(chart, 2, 1), Data(chart, 2, 2), Data(chart, 1, 7), Data(chart, 1, 8), Data(chart, 200, 9), Data(chart, 200, 10)},
+        Assert.That({Data(chart.MSChart1, 2, 1), Data(chart.MSChart1, 2, 2), Data(chart.MSChart1, 1, 7), Data(chart.MSChart1, 1, 8), Data(chart.MSChart1, 200, 9), Data(chart.MSChart1, 200, 10)},
                     [Is].EqualTo({26.6, 43.8, 38.2, 34.9, 49.6, 30}).Within(0.05))
         Assert.That(chart.MSChart1.Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdX).ValueScale.Minimum, [Is].EqualTo(20))
     End Sub
