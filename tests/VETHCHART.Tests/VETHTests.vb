@@ -68,6 +68,16 @@ Public Class VETHTests
     End Sub
 
     <Test>
+    Public Sub ExcelOutputRejectsBadInputBeforeStartingExcel()
+        Dim chart As VETHCHART.VETH = OpenVeth()
+        chart.TabControl2.SelectedTab = chart.TabPage5
+        chart.地表伝熱量.Text = "150"
+        Dim forms As Integer = Application.OpenForms.Count
+        Assert.That(Messages(AddressOf chart.Button4.PerformClick)(0), [Does].StartWith("地表伝熱量100W/m^2以上は算定できません。"))
+        Assert.That(Application.OpenForms.Count, [Is].EqualTo(forms))
+    End Sub
+
+    <Test>
     Public Sub InputsAreKeptAcrossCloseAndLoad()
         Dim chart As VETHCHART.VETH = OpenVeth()
         chart.AC.Text = "2.5"
