@@ -9,7 +9,7 @@ if [ "$(id -u)" = 0 ]; then
         libmono-system-runtime4.0-cil xvfb openbox fonts-droid-fallback cups cups-bsd printer-driver-cups-pdf fp-utils xchm
     # The printer's stand-in: a CUPS queue that writes PDF files to $HOME/PDF.
     pgrep -x cupsd > /dev/null || cupsd
-    sleep 1
+    for _ in $(seq 20); do lpstat -r > /dev/null 2>&1 && break; sleep 0.5; done
     lpadmin -p PDF -v cups-pdf:/ -P /usr/share/ppd/cups-pdf/CUPS-PDF_opt.ppd -E
     lpadmin -d PDF
 fi
