@@ -12,13 +12,10 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public ReadOnly Property Workbooks As New Workbooks
 
-        Public Property Visible As Boolean
-            Get
-                Return window IsNot Nothing AndAlso window.Visible
-            End Get
+        Public WriteOnly Property Visible As Boolean
             Set(ByVal value As Boolean)
                 If value AndAlso window Is Nothing AndAlso Workbooks.Last IsNot Nothing Then
-                    window = New System.Windows.Forms.Form With {.Text = "Excel - Book" & Workbooks.Count, .Width = 800, .Height = 500}
+                    window = New System.Windows.Forms.Form With {.Text = "Excel - Book1", .Width = 800, .Height = 500}
                     window.Controls.Add(Workbooks.Last.Worksheets(1).Grid)
                 End If
                 If window IsNot Nothing Then window.Visible = value
@@ -28,11 +25,9 @@ Namespace Microsoft.Office.Interop.Excel
 
     Public Class Workbooks
         Friend Last As Workbook
-        Friend Count As Integer
 
         Public Function Add() As Workbook
             Last = New Workbook
-            Count += 1
             Return Last
         End Function
     End Class
@@ -84,10 +79,7 @@ Namespace Microsoft.Office.Interop.Excel
             Me.cell = cell
         End Sub
 
-        Public Property Value As Object
-            Get
-                Return cell.Value
-            End Get
+        Public WriteOnly Property Value As Object
             Set(ByVal value As Object)
                 cell.Value = value
             End Set
