@@ -542,6 +542,7 @@ Partial Public Class Fog
         ' Printing starts only when the dialog returns OK; cancelling does nothing.
         If flag = DialogResult.OK Then
 
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
 
         End If

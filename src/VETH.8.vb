@@ -89,6 +89,7 @@ Partial Public Class VETH
 
         'ダイアログボックスでOKがクリックされたときのみ印刷
         If DialogResult1 = DialogResult.OK Then
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
         End If
 
@@ -152,6 +153,7 @@ Partial Public Class VETH
 
         'ダイアログボックスでOKがクリックされたときのみ印刷
         If DialogResult1 = DialogResult.OK Then
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController
             PrintDocument1.Print()
         End If
     End Sub

@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports System.Linq
 Imports VETHCHART
 
@@ -53,6 +54,18 @@ Public Class FogTests
         Fill(fg.設定気温, 31, fg.蒸発比率, "0.80")
         fg.Button4.PerformClick()
         Assert.That(BluePixels(fg.PrintDocument1), [Is].GreaterThan(100))
+    End Sub
+
+    <Test>
+    Public Sub PrintAndPreviewWorkInEitherOrder()
+        Dim fg As Fog = OpenFog()
+        fg.Button1.PerformClick()
+        Dim previewed As New List(Of Boolean)
+        AddHandler fg.PrintDocument1.PrintPage, Sub() previewed.Add(fg.PrintDocument1.PrintController.IsPreview)
+        Answer(AddressOf fg.MenuItem16.PerformClick)
+        Answer(AddressOf fg.MenuItem15.PerformClick)
+        Answer(AddressOf fg.MenuItem16.PerformClick)
+        Assert.That(previewed, [Is].EqualTo({True, False, True}))
     End Sub
 
     <Test>

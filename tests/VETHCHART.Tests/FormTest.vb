@@ -73,6 +73,22 @@ Public MustInherit Class FormTest
             End Sub)
     End Sub
 
+    ''' <summary>Runs the action, pressing OK in the print dialog and closing the print preview once it has had time to draw.</summary>
+    Protected Shared Sub Answer(ByVal action As Action)
+        Dim ticks As Integer = 0
+        WhileTicking(action,
+            Sub()
+                For Each dialog As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToList()
+                    If Not TypeOf dialog Is PrintPreviewDialog Then
+                        dialog.AcceptButton.PerformClick()
+                    ElseIf ticks >= 20 Then
+                        dialog.Close()
+                    End If
+                    ticks += 1
+                Next
+            End Sub)
+    End Sub
+
     ' A modal window runs its own message loop, in which the timer still ticks.
     Private Shared Sub WhileTicking(ByVal action As Action, ByVal tick As Action)
         Dim timer As New Timer With {.Interval = 50}
