@@ -18,14 +18,16 @@ packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages:
 
 export DISPLAY=:91 MONO_MWF_SCALING=disable MONO_IOMAP=all
 Xvfb $DISPLAY -screen 0 1280x1024x24 -nolisten tcp & xvfb=$!
-trap 'kill $wm 2>/dev/null; sleep 1; kill $xvfb 2>/dev/null' EXIT
+# The tests answer Mono's file dialogs in their own folders; a HOME of the run keeps that out of the user's settings.
+home=$(mktemp -d)
+trap 'kill $wm 2>/dev/null; sleep 1; kill $xvfb 2>/dev/null; rm -rf "$home"' EXIT
 sleep 2
 openbox & wm=$!
 sleep 2
 
 cd tests/VETHCHART.Tests/bin/Release/net48
 status=0
-timeout 1200 mono "$packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe" VETHCHART.Tests.dll \
+HOME=$home timeout 1200 mono "$packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe" VETHCHART.Tests.dll \
     --result=TestResult.xml || status=$?
 summary=$(grep -o '<test-run [^>]*>' TestResult.xml)
 passed=$(sed 's/.* passed="\([0-9]*\)".*/\1/' <<< "$summary")
