@@ -55,48 +55,54 @@ Partial Public Class Fog
 
         'テキストの読込
         i = 0
-        file = FreeFile()
-        FileOpen(file, "FogData.ini", OpenMode.Input)
-        ' Each line goes into the next slot, so a value's meaning comes only from its position.
-        ' That order must match the order Fog_Closed writes.
-        Do Until EOF(file)
-            rc = LineInput(file)
-            aa(i) = rc
-            i = i + 1
-        Loop
-        FileClose(file)
-        '格納
-        床面積.Text = aa(0)
-        壁面積.Text = aa(1)
-        透過率.Text = aa(2)
-        反射率.Text = aa(3)
-        貫流率.Text = aa(4)
-        外乾球.Text = aa(5)
-        外湿球.Text = aa(6)
-        外日射.Text = aa(7)
-        内乾球.Text = aa(8)
-        内湿球.Text = aa(9)
-        熱流板.Text = aa(10)
-        設定気温.Text = aa(11)
-        蒸発比率.Text = aa(12)
-        ' In the saved file, 0 means checked and 1 means unchecked. Any other value leaves the
-        ' button as the designer set it. Option Strict Off lets the stored text be compared with
-        ' the number.
-        If aa(13) = 0 Then
-            RadioButton1.Checked = True
-        ElseIf aa(13) = 1 Then
-            RadioButton1.Checked = False
-        End If
-        If aa(14) = 0 Then
-            RadioButton2.Checked = True
-        ElseIf aa(14) = 1 Then
-            RadioButton2.Checked = False
-        End If
-        ' As with the radio buttons, 0 restores Checked and 1 restores Unchecked.
-        If aa(15) = 0 Then
-            CheckBox1.CheckState = CheckState.Checked 'チェック
-        ElseIf aa(15) = 1 Then
-            CheckBox1.CheckState = CheckState.Unchecked 'チェックはずし
+        ' Without FogData.ini, as on a first start elsewhere, the form keeps its designed inputs.
+        If Dir("FogData.ini") <> "" Then
+            file = FreeFile()
+            FileOpen(file, "FogData.ini", OpenMode.Input)
+            ' Each line goes into the next slot, so a value's meaning comes only from its position.
+            ' That order must match the order Fog_Closed writes.
+            Do Until EOF(file)
+                rc = LineInput(file)
+                aa(i) = rc
+                i = i + 1
+            Loop
+            FileClose(file)
+            '格納
+            床面積.Text = aa(0)
+            壁面積.Text = aa(1)
+            透過率.Text = aa(2)
+            反射率.Text = aa(3)
+            貫流率.Text = aa(4)
+            外乾球.Text = aa(5)
+            外湿球.Text = aa(6)
+            外日射.Text = aa(7)
+            内乾球.Text = aa(8)
+            内湿球.Text = aa(9)
+            熱流板.Text = aa(10)
+            設定気温.Text = aa(11)
+            蒸発比率.Text = aa(12)
+            ' In the saved file, 0 means checked and 1 means unchecked. Any other value leaves the
+            ' button as the designer set it. Option Strict Off lets the stored text be compared with
+            ' the number.
+            If aa(13) = 0 Then
+                RadioButton1.Checked = True
+            ElseIf aa(13) = 1 Then
+                RadioButton1.Checked = False
+            End If
+            If aa(14) = 0 Then
+                RadioButton2.Checked = True
+            ElseIf aa(14) = 1 Then
+                RadioButton2.Checked = False
+            End If
+            ' As with the radio buttons, 0 restores Checked and 1 restores Unchecked.
+            If aa(15) = 0 Then
+                CheckBox1.CheckState = CheckState.Checked 'チェック
+            ElseIf aa(15) = 1 Then
+                CheckBox1.CheckState = CheckState.Unchecked 'チェックはずし
+            End If
+            ' The handlers of the flags set above clear 外日射 and reset 熱流板, so both are read again.
+            外日射.Text = aa(7)
+            熱流板.Text = aa(10)
         End If
 
 

@@ -243,7 +243,7 @@ Partial Public Class Fog
                 Exit Sub
             End If
 
-            If dou15 < 0 Or dou15 > 1 Then
+            If dou15 <= 0 Or dou15 > 1 Then
                 MsgBox("細霧蒸発比率の入力値を確認してください。", MsgBoxStyle.Critical)
                 Exit Sub
             End If
@@ -331,9 +331,10 @@ Partial Public Class Fog
             dou10 = dou24 / (dou21 * (dou29 - dou30))
 
             dou1 = dou10 * ((dou37 + dou38) / 2)
-            ' A negative result means the load or the enthalpy gap is negative. The run stops
-            ' before anything is displayed.
-            If dou1 < 0 Then
+            ' A negative result means the load or the enthalpy gap is negative. No load, or equal
+            ' enthalpies, leave nothing to divide the humidity below by. The run stops before
+            ' anything is displayed.
+            If dou1 <= 0 Or Double.IsNaN(dou1) Or Double.IsInfinity(dou1) Then
                 MsgBox("換気率の算定結果がマイナスとなります。" & vbCrLf & "入力値を変更してください。", MsgBoxStyle.Critical)
                 Exit Sub
             Else
@@ -513,6 +514,9 @@ Partial Public Class Fog
         e.Graphics.DrawString("目標室温:" & 設定気温.Text & "℃" & vbCrLf & "細霧蒸発比率:" & 蒸発比率.Text _
         & vbCrLf & vbCrLf & "必要蒸発散速度:" & 必要蒸発.Text & vbCrLf & "不足蒸発速度:" _
         & 不足蒸発.Text & vbCrLf & "細霧噴霧量:" & 噴霧量.Text, ValF, Brushes.Black, 560, 545)
+        bmp.Dispose()
+        ValF.Dispose()
+        TitF.Dispose()
 
 
     End Sub

@@ -369,7 +369,9 @@ Partial Public Class Fog
             蒸発比率.Text = data(15)
         Catch
             ' Any failure ends up here, including a bad line or too many lines. Controls already
-            ' assigned before the failure keep their new values.
+            ' assigned before the failure keep their new values. A file left open by a failed read
+            ' is closed.
+            FileClose()
             MsgBox("開こうとしているファイルに異常があります。" + vbCrLf + "確認してください。", 16)
         End Try
     End Sub

@@ -326,8 +326,9 @@ Inherits System.Windows.Forms.Form
         c = b * ((Vi + Vo) / 2)
 
         'マイナスの処理
-        If b < 0 Then
-            ' This is reached when s is negative or when indoor enthalpy is below outdoor.
+        If b <= 0 Or Double.IsNaN(b) Or Double.IsInfinity(b) Then
+            ' This is reached when s is negative or when indoor enthalpy is below outdoor, and when
+            ' s is zero or the enthalpies are equal, which leave the humidity below undefined.
             MsgBox("換気率の算定結果がマイナスとなります。" & vbNewLine & _
                    "入力値を変更してください。", 16)
             Exit Sub
@@ -545,8 +546,9 @@ Inherits System.Windows.Forms.Form
 
             If y(x) > Ro Then
                 y(x) = Ro
-            ElseIf y(x) > R Then
-                y(x) = R
+            End If
+            If y(x) > R Then
+                y(x) = Format(R, "0")
             End If
 
             ' The axis start is rounded down to a multiple of 5. For example, 37 becomes 35.

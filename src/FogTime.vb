@@ -7,14 +7,17 @@ Public Class FogTime
         Dim Text As String
         Dim st As Integer = 0
         filee = FreeFile()
-        FileOpen(filee, "FogTimeData.ini", OpenMode.Input)
-        ' The data array holds at most four lines, and a fifth would run past it.
-        Do Until EOF(filee)
-            Text = LineInput(filee)
-            data(st) = Text
-            st = st + 1
-        Loop
-        FileClose(filee)
+        ' Without FogTimeData.ini, as on a first start elsewhere, the boxes stay empty.
+        If Dir("FogTimeData.ini") <> "" Then
+            FileOpen(filee, "FogTimeData.ini", OpenMode.Input)
+            ' The data array holds at most four lines, and a fifth would run past it.
+            Do Until EOF(filee)
+                Text = LineInput(filee)
+                data(st) = Text
+                st = st + 1
+            Loop
+            FileClose(filee)
+        End If
         噴霧量.Text = AIN
         ノズル噴霧量.Text = data(1)
         噴霧時間.Text = data(2)

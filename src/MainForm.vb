@@ -17,19 +17,22 @@ Public Class MainForm
         ' Only two lines fit; a DATA.ini with more lines fails at fileindex(k).
         Dim fileindex(1) As Object
         Dim k As Integer = 0
-        FileOpen(fileno, "DATA.ini", OpenMode.Input)
-        While Not EOF(fileno)
-            Dim strRecord As String = LineInput(fileno)
-            fileindex(k) = strRecord
-            k = k + 1
-        End While
-        FileClose(fileno)
-        ' DATA.ini holds "0" when Top Most is on and "1" when off, and the line is compared as a
-        ' number. Setting CheckState raises CheckedChanged, which applies TopMost.
-        If fileindex(0) = 0 Then
-            CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
-        ElseIf fileindex(0) = 1 Then
-            CheckBox1.CheckState = System.Windows.Forms.CheckState.Unchecked
+        ' Without DATA.ini, as on a first start elsewhere, the box keeps its designed state.
+        If Dir("DATA.ini") <> "" Then
+            FileOpen(fileno, "DATA.ini", OpenMode.Input)
+            While Not EOF(fileno)
+                Dim strRecord As String = LineInput(fileno)
+                fileindex(k) = strRecord
+                k = k + 1
+            End While
+            FileClose(fileno)
+            ' DATA.ini holds "0" when Top Most is on and "1" when off, and the line is compared as a
+            ' number. Setting CheckState raises CheckedChanged, which applies TopMost.
+            If fileindex(0) = 0 Then
+                CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
+            ElseIf fileindex(0) = 1 Then
+                CheckBox1.CheckState = System.Windows.Forms.CheckState.Unchecked
+            End If
         End If
         Dim myProcessName As String
         Dim myProcesses() As Process

@@ -16,56 +16,59 @@ Partial Public Class VETH
         ' array.
         Dim data(15) As Object
         Dim count As Integer = 0
-        ' The file must already exist, because opening for Input fails on a missing file. Its line
-        ' order has to match what VETH_Closed writes, indices 0 to 14.
-        FileOpen(f, "VETHData.ini", OpenMode.Input)
-        Do While Not EOF(f)
-            Dim buf As String
-            buf = LineInput(f)
-            data(count) = buf
-            count = count + 1
-        Loop
-        FileClose(f)
-        'テキストボックスとかに適用
-        床面積.Text = data(0)
-        壁面積.Text = data(1)
-        透過率.Text = data(2)
-        反射率.Text = data(3)
-        熱貫流率.Text = data(4)
-        外乾球.Text = data(5)
-        外湿球.Text = data(6)
-        外日射.Text = data(7)
-        地表伝熱量.Text = data(8)
-        AC.Text = data(9)
-        間隔.Text = data(10)
-        ' Setting Checked raises that button's CheckedChanged handler, which may rearrange the
-        ' layout and overwrite fields loaded above: RadioButton2's handler clears 外日射 and
-        ' RadioButton3's sets 壁面積 to 1. Only "0" lines act here; "1" sets Checked to False, which
-        ' checks no other button.
-        Select Case data(11)
-            Case 0
-                RadioButton1.Checked = True
-            Case 1
-                RadioButton1.Checked = False
-        End Select
-        Select Case data(12)
-            Case 0
-                RadioButton2.Checked = True
-            Case 1
-                RadioButton2.Checked = False
-        End Select
-        Select Case data(13)
-            Case 0
-                RadioButton3.Checked = True
-            Case 1
-                RadioButton3.Checked = False
-        End Select
-        Select Case data(14)
-            Case 0
-                RadioButton4.Checked = True
-            Case 1
-                RadioButton4.Checked = False
-        End Select
+        ' Without VETHData.ini, as on a first start elsewhere, the form keeps its designed inputs.
+        ' The line order has to match what VETH_Closed writes, indices 0 to 14.
+        If Dir("VETHData.ini") <> "" Then
+            FileOpen(f, "VETHData.ini", OpenMode.Input)
+            Do While Not EOF(f)
+                Dim buf As String
+                buf = LineInput(f)
+                data(count) = buf
+                count = count + 1
+            Loop
+            FileClose(f)
+            'テキストボックスとかに適用
+            床面積.Text = data(0)
+            壁面積.Text = data(1)
+            透過率.Text = data(2)
+            反射率.Text = data(3)
+            熱貫流率.Text = data(4)
+            外乾球.Text = data(5)
+            外湿球.Text = data(6)
+            外日射.Text = data(7)
+            地表伝熱量.Text = data(8)
+            AC.Text = data(9)
+            間隔.Text = data(10)
+            ' Setting Checked raises that button's CheckedChanged handler, which may rearrange the
+            ' layout and overwrite fields loaded above: RadioButton2's handler clears 外日射, which is
+            ' read again after them, and RadioButton3's sets 壁面積 to 1. Only "0" lines act here; "1"
+            ' sets Checked to False, which checks no other button.
+            Select Case data(11)
+                Case 0
+                    RadioButton1.Checked = True
+                Case 1
+                    RadioButton1.Checked = False
+            End Select
+            Select Case data(12)
+                Case 0
+                    RadioButton2.Checked = True
+                Case 1
+                    RadioButton2.Checked = False
+            End Select
+            Select Case data(13)
+                Case 0
+                    RadioButton3.Checked = True
+                Case 1
+                    RadioButton3.Checked = False
+            End Select
+            Select Case data(14)
+                Case 0
+                    RadioButton4.Checked = True
+                Case 1
+                    RadioButton4.Checked = False
+            End Select
+            外日射.Text = data(7)
+        End If
         ' GetProcessesByName also returns this process, so one match gives UBound 0 and any other
         ' count stops startup.
         Dim exeName As String

@@ -12,12 +12,14 @@ Partial Public Class VETH
         ' This is always True, so comparing Checked with it is the same as testing Checked.
         Dim sheetcheck As Boolean = True '判別用変数
         Dim p, col As Object '制御変数
-        ' These are Double because the step cp may be fractional. The value is also used as an
-        ' array index.
+        ' These are Double because the step cp may be fractional. The whole part of i is also
+        ' used as an array index.
         Dim i, j As Double '制御変数
-        ' The first index is the ventilation rate, rounded from Double to a whole index in
-        ' 0..22. The second index is the evaporation rate 1..200. Index 0 of the second
-        ' dimension stays 0 and is read by the curve check.
+        ' i is worked out from the step n, so that the rates are exact and match the tests below.
+        Dim n As Integer '換気率の段数
+        ' The first index is the ventilation rate, rounded down to a whole index in 0..22, so
+        ' rates one step or more apart never share a row. The second index is the evaporation
+        ' rate 1..200. Index 0 of the second dimension stays 0 and is read by the curve check.
         Dim C0(22, 200), RH0(22, 200) As Double '乾球温度・相対湿度データバッファー
 
         '基本入力データ 数値チェック エラーメッセージ
@@ -235,7 +237,8 @@ Partial Public Class VETH
 
                 '地表面の面積あたり純放射量 =地表面から奪われる熱量（地表面加熱）
                 '換気率の設定 行列変化表現
-                For i = Ac1 To Ac1 + cp * 3 Step cp
+                For n = 0 To 3
+                    i = Ac1 + cp * n
                     For j = 1 To 200 Step 1
 
                         If RadioButton3.Checked = sheetcheck Then
@@ -246,20 +249,20 @@ Partial Public Class VETH
                             ' 0.72 - 2.93) / (0.59 + 0.13), about 3.9 ℃ above outside. Here Af
                             ' holds the cover/floor area ratio, which is why it must be at
                             ' least 1.
-                            C0(i, j) = hc + ((純放射.Text / 1.163 / 60) - (地表伝熱量.Text / 1.163 / 60) - 0.585 * j) _
+                            C0(Int(i), j) = hc + ((純放射.Text / 1.163 / 60) - (地表伝熱量.Text / 1.163 / 60) - 0.585 * j) _
                                     / (0.25 * (1 / 外比容積.Text) * i + 熱貫流率.Text / 69.78 * Af)
                         ElseIf RadioButton4.Checked = sheetcheck Then
                             ' This is the same balance, but cover area Av and floor area Af
                             ' are entered separately, so the ratio Av / Af takes the place of
                             ' Af.
-                            C0(i, j) = hc + ((純放射.Text / 1.163 / 60) - (地表伝熱量.Text / 1.163 / 60) - 0.585 * j) _
+                            C0(Int(i), j) = hc + ((純放射.Text / 1.163 / 60) - (地表伝熱量.Text / 1.163 / 60) - 0.585 * j) _
                                   / (0.25 * (1 / 外比容積.Text) * i + 熱貫流率.Text / 69.78 * (Av / Af))
                         End If
 
                         ' This is the same saturation vapour pressure formula as for the
                         ' outside air, evaluated at the indoor temperature. At 20 ℃ it gives
                         ' about 23.4 hPa.
-                        SV = Math.Exp(1.809378 + 0.07266115 * C0(i, j) + (-0.00030038790000000003 * C0(i, j) ^ 2) + (0.000001181765 * C0(i, j) ^ 3) + (-0.000000003863083 * C0(i, j) ^ 4))
+                        SV = Math.Exp(1.809378 + 0.07266115 * C0(Int(i), j) + (-0.00030038790000000003 * C0(Int(i), j) ^ 2) + (0.000001181765 * C0(Int(i), j) ^ 3) + (-0.000000003863083 * C0(Int(i), j) ^ 4))
 
                         If SV < 0 Then : SV = 0 : End If
 
@@ -278,25 +281,26 @@ Partial Public Class VETH
 
                         ' Only the lower bound is clamped. Values above 100 are kept because
                         ' the curve check and the listing both stop on RH0 > 100.
-                        RH0(i, j) = 100 * RV / SV
+                        RH0(Int(i), j) = 100 * RV / SV
 
-                        If RH0(i, j) < 0 Then
-                            RH0(i, j) = 0
+                        If RH0(Int(i), j) < 0 Then
+                            RH0(Int(i), j) = 0
                         End If
                     Next
                 Next
 
                 '上昇曲線の検証
-                For i = Ac1 To Ac1 + cp * 3 Step cp
+                For n = 0 To 3
+                    i = Ac1 + cp * n
                     For j = 1 To 200
-                        ' For j = 1 the previous cell RH0(i, 0) is never written and stays 0,
+                        ' For j = 1 the previous cell RH0(Int(i), 0) is never written and stays 0,
                         ' so the first point is never replaced. From the second consecutive
                         ' point above 100 % onward, each cell copies its already-replaced
                         ' predecessor, so the curve stays at the first point that went over
                         ' 100 %.
-                        If RH0(i, j) > 100 And RH0(i, j - 1) > 100 Then
-                            RH0(i, j) = RH0(i, j - 1)
-                            C0(i, j) = C0(i, j - 1)
+                        If RH0(Int(i), j) > 100 And RH0(Int(i), j - 1) > 100 Then
+                            RH0(Int(i), j) = RH0(Int(i), j - 1)
+                            C0(Int(i), j) = C0(Int(i), j - 1)
                         End If
                     Next
                 Next
@@ -328,10 +332,10 @@ Partial Public Class VETH
 
                     '凡例の表現
                     .Legend.Location.Visible = True
-                    .Plot.SeriesCollection(1).LegendText = "換気率  " & Ac1 & ".0"
-                    .Plot.SeriesCollection(3).LegendText = "換気率  " & Ac1 + cp & ".0"
-                    .Plot.SeriesCollection(5).LegendText = "換気率  " & Ac1 + cp * 2 & ".0"
-                    .Plot.SeriesCollection(7).LegendText = "換気率  " & Ac1 + cp * 3 & ".0"
+                    .Plot.SeriesCollection(1).LegendText = "換気率  " & Format(Ac1, "0.0")
+                    .Plot.SeriesCollection(3).LegendText = "換気率  " & Format(Ac1 + cp, "0.0")
+                    .Plot.SeriesCollection(5).LegendText = "換気率  " & Format(Ac1 + cp * 2, "0.0")
+                    .Plot.SeriesCollection(7).LegendText = "換気率  " & Format(Ac1 + cp * 3, "0.0")
                     .Plot.SeriesCollection(9).LegendText = "外気"
                     '凡例の表現
 
@@ -354,7 +358,8 @@ Partial Public Class VETH
 
                     ' Each rate writes only its own column pair. The equality tests rely on i
                     ' repeating exactly the steps of the calculation loops.
-                    For i = Ac1 To Ac1 + cp * 3 Step cp '換気率定数による反復計算
+                    For n = 0 To 3 '換気率定数による反復計算
+                        i = Ac1 + cp * n
 
                         For p = 1 To 200
 
@@ -364,27 +369,27 @@ Partial Public Class VETH
                                 '検証済みデータの羅列 換気率変化
 
                                 If i = Ac1 And col = 1 Then
-                                    .Data = RH0(i, p)
+                                    .Data = RH0(Int(i), p)
                                 ElseIf i = Ac1 And col = 2 Then
-                                    .Data = C0(i, p)
+                                    .Data = C0(Int(i), p)
                                 End If
 
                                 If i = Ac1 + cp And col = 3 Then
-                                    .Data = RH0(i, p)
+                                    .Data = RH0(Int(i), p)
                                 ElseIf i = Ac1 + cp And col = 4 Then
-                                    .Data = C0(i, p)
+                                    .Data = C0(Int(i), p)
                                 End If
 
                                 If i = Ac1 + cp * 2 And col = 5 Then
-                                    .Data = RH0(i, p)
+                                    .Data = RH0(Int(i), p)
                                 ElseIf i = Ac1 + cp * 2 And col = 6 Then
-                                    .Data = C0(i, p)
+                                    .Data = C0(Int(i), p)
                                 End If
 
                                 If i = Ac1 + cp * 3 And col = 7 Then
-                                    .Data = RH0(i, p)
+                                    .Data = RH0(Int(i), p)
                                 ElseIf i = Ac1 + cp * 3 And col = 8 Then
-                                    .Data = C0(i, p)
+                                    .Data = C0(Int(i), p)
                                 End If
                             Next
                         Next
@@ -433,21 +438,23 @@ Partial Public Class VETH
 
                 RV = Format(RV, "0.0")
 
-                For i = Ac1 To Ac1 + cp * 3 Step cp
+                For n = 0 To 3
+                    i = Ac1 + cp * n
                     For j = 1 To 200
                         ' Values are rounded to one decimal before listing, so the stop test
                         ' below compares the rounded humidity.
-                        C0(i, j) = Format(C0(i, j), "0.0")
-                        RH0(i, j) = Format(RH0(i, j), "0.0")
+                        C0(Int(i), j) = Format(C0(Int(i), j), "0.0")
+                        RH0(Int(i), j) = Format(RH0(Int(i), j), "0.0")
                     Next
                 Next
 
-                For i = Ac1 To Ac1 + cp * 3 Step cp
+                For n = 0 To 3
+                    i = Ac1 + cp * n
                     For j = 1 To 200
-                        TextBox1.Text = TextBox1.Text & "換気率, " & i & ",　蒸発散速度, " & j & ",　相対湿度, " & RH0(i, j) & ",  乾球温度, " & C0(i, j) & vbCrLf
+                        TextBox1.Text = TextBox1.Text & "換気率, " & i & ",　蒸発散速度, " & j & ",　相対湿度, " & RH0(Int(i), j) & ",  乾球温度, " & C0(Int(i), j) & vbCrLf
                         ' Each rate's list ends after the first row above 100 %. That row is
                         ' still printed and is followed by a blank line.
-                        If RH0(i, j) > 100 Then
+                        If RH0(Int(i), j) > 100 Then
                             TextBox1.Text = TextBox1.Text & vbCrLf
                             Exit For
                         End If
@@ -459,7 +466,7 @@ Partial Public Class VETH
                 外湿.Text = ave & "℃" : 外相湿.Text = 外湿度.Text & "%"
 
                 'グラフ出力範囲外のデータの置き換え
-                i = Ac1
+                i = Int(Ac1)
                 ' The axis minimum comes from the first point of the lowest rate. It is never
                 ' above the outside humidity, since both are compared after rounding to whole
                 ' percent.

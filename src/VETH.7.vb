@@ -32,6 +32,7 @@ Partial Public Class VETH
         Dim d_hout As Double '温室外エンタルピー
         Dim d_IR As Double '温室内純放射量
         Dim d_AC As Double '換気率ループ用
+        Dim i_AC As Integer '換気率の段数
         Dim d_i As Double '拡張ループカウント用
 
         '入力ボックスの入力値確認
@@ -291,10 +292,13 @@ Partial Public Class VETH
                 d_IR = d_Irout '温室内純放射量直接入力
             End If
 
-            ' d_AC is used directly as the first array index, so d_eV + 3 * d_eVi must not exceed
-            ' 22. The checks cap d_eV at 10 and d_eVi at 4, giving 10 + 12 = 22. Example: d_eV 2
-            ' and d_eVi 1.5 give the rates 2, 3.5, 5 and 6.5.
-            For d_AC = d_eV To CDbl(d_eV + (d_eVi * 3)) Step d_eVi
+            ' d_AC is worked out from the step i_AC, so that it matches the tests of the output loop
+            ' exactly. Rounded down, it is the first array index, so rates one step or more apart
+            ' never share a row, and d_eV + 3 * d_eVi must not exceed 22. The checks cap d_eV at 10
+            ' and d_eVi at 4, giving 10 + 12 = 22. Example: d_eV 2 and d_eVi 1.5 give the rates 2,
+            ' 3.5, 5 and 6.5.
+            For i_AC = 0 To 3
+                d_AC = d_eV + d_eVi * i_AC
                 ' d_i is the evaporation rate in g/m2/min (the sheet labels it 蒸発速度), tried from 1
                 ' to 200 for each ventilation rate.
                 For d_i = 1 To 200
@@ -304,54 +308,54 @@ Partial Public Class VETH
                         ' d_A1 itself scales the transmission term. 69.78 equals 1.163 * 60, the
                         ' same divisor the radiation terms use, so all heat terms share one unit.
                         ' The 0.585 * d_i term lowers the numerator as evaporation rises.
-                        d_TR(d_AC, d_i) = d_tdb + ((d_IR / 1.163 / 60 - d_Q / 1.163 / 60 - _
+                        d_TR(Int(d_AC), d_i) = d_tdb + ((d_IR / 1.163 / 60 - d_Q / 1.163 / 60 - _
                         0.585 * d_i) / (0.25 * (1 / d_CVout) * d_AC + CDbl(熱貫流率.Text) / 69.78 * d_A1))
                     ElseIf RadioButton4.Checked = b_true Then
 
                         ' Under RadioButton4 both boxes hold real areas and the ratio d_A2 / d_A1
                         ' is used; the earlier check keeps that ratio at 1 or more.
-                        d_TR(d_AC, d_i) = d_tdb + ((d_IR / 1.163 / 60 - d_Q / 1.163 / 60 - _
+                        d_TR(Int(d_AC), d_i) = d_tdb + ((d_IR / 1.163 / 60 - d_Q / 1.163 / 60 - _
                             0.585 * d_i) / (0.25 * (1 / d_CVout) * d_AC + CDbl(熱貫流率.Text) / 69.78 * (d_A2 / d_A1)))
 
                     End If
 
-                    d_ES(d_AC, d_i) = Math.Exp(1.809378 + 0.07266115 * d_TR(d_AC, d_i) + _
-                                                   -0.0003003879 * (d_TR(d_AC, d_i) ^ 2) + _
-                                                   0.000001181765 * (d_TR(d_AC, d_i) ^ 3) + _
-                                                   -0.000000003863083 * (d_TR(d_AC, d_i) ^ 4))
+                    d_ES(Int(d_AC), d_i) = Math.Exp(1.809378 + 0.07266115 * d_TR(Int(d_AC), d_i) + _
+                                                   -0.0003003879 * (d_TR(Int(d_AC), d_i) ^ 2) + _
+                                                   0.000001181765 * (d_TR(Int(d_AC), d_i) ^ 3) + _
+                                                   -0.000000003863083 * (d_TR(Int(d_AC), d_i) ^ 4))
 
                     '飽和水蒸気圧(R線)
-                    If d_ES(d_AC, d_i) < 0 Then
-                        d_ES(d_AC, d_i) = 0
+                    If d_ES(Int(d_AC), d_i) < 0 Then
+                        d_ES(Int(d_AC), d_i) = 0
                     End If
                     ' 1 / d_CVout * d_AC is the air mass per m2 per minute, and d_i / 1000 turns
                     ' grams into kg. Example: d_CVout 0.85 and d_AC 3 give 3.53 kg, so d_i 10 adds
                     ' 0.01 / 3.53 = 0.0028 kg/kg' to the outdoor humidity.
-                    d_win(d_AC, d_i) = d_winout + d_i / 1000 / (1 / d_CVout * d_AC)
+                    d_win(Int(d_AC), d_i) = d_winout + d_i / 1000 / (1 / d_CVout * d_AC)
                     '絶対湿度
-                    If d_win(d_AC, d_i) < 0 Then
-                        d_win(d_AC, d_i) = 0
+                    If d_win(Int(d_AC), d_i) < 0 Then
+                        d_win(Int(d_AC), d_i) = 0
                     End If
                     ' The inverse of the 2-6 formula at the same fixed 1013 hPa; 0.01 kg/kg' gives
                     ' about 16.3 hPa.
-                    d_AH(d_AC, d_i) = d_win(d_AC, d_i) * 1013 / 0.622 '温室内水蒸気圧
-                    If d_AH(d_AC, d_i) < 0 Then
-                        d_AH(d_AC, d_i) = 0
+                    d_AH(Int(d_AC), d_i) = d_win(Int(d_AC), d_i) * 1013 / 0.622 '温室内水蒸気圧
+                    If d_AH(Int(d_AC), d_i) < 0 Then
+                        d_AH(Int(d_AC), d_i) = 0
                     End If
                     ' Only the lower bound is clamped here, so d_phi may go above 100; the output
                     ' loop uses that to stop writing.
-                    d_phi(d_AC, d_i) = 100 * d_AH(d_AC, d_i) / d_ES(d_AC, d_i)
+                    d_phi(Int(d_AC), d_i) = 100 * d_AH(Int(d_AC), d_i) / d_ES(Int(d_AC), d_i)
                     '相対湿度
-                    If d_phi(d_AC, d_i) < 0 Then
-                        d_phi(d_AC, d_i) = 0
+                    If d_phi(Int(d_AC), d_i) < 0 Then
+                        d_phi(Int(d_AC), d_i) = 0
                     End If
 
-                    d_CV(d_AC, d_i) = 0.00455 * (d_win(d_AC, d_i) + 0.622) * _
-                                       (273.15 + d_TR(d_AC, d_i)) '比容積（2-7式）
-                    d_h(d_AC, d_i) = 1.005 * d_TR(d_AC, d_i) + (2501 + 1.846 * d_TR(d_AC, d_i)) _
-                        * d_win(d_AC, d_i) '比エンタルピ（2-8式）
+                    d_CV(Int(d_AC), d_i) = 0.00455 * (d_win(Int(d_AC), d_i) + 0.622) * _
+                                       (273.15 + d_TR(Int(d_AC), d_i)) '比容積（2-7式）
+                    d_h(Int(d_AC), d_i) = 1.005 * d_TR(Int(d_AC), d_i) + (2501 + 1.846 * d_TR(Int(d_AC), d_i)) _
+                        * d_win(Int(d_AC), d_i) '比エンタルピ（2-8式）
                 Next d_i
-            Next d_AC
+            Next i_AC
 
         End If
 
@@ -510,25 +514,27 @@ Partial Public Class VETH
         ' d_IR is rounded only after the calculation loop has used its full value.
         d_IR = Format(d_IR, "0.0")
         Sheet.Cells(8, 1).Value = d_IR
-        For d_AC = d_eV To CDbl(d_eV + (d_eVi * 3)) Step d_eVi
+        For i_AC = 0 To 3
+            d_AC = d_eV + d_eVi * i_AC
 
             For d_i = 1 To 200
 
                 ' Format returns text that is converted back to Double, so this rounds the arrays
                 ' in place. It must stay after the calculation loop, which needs full precision,
                 ' and before the sheet is written.
-                d_TR(d_AC, d_i) = Format(d_TR(d_AC, d_i), "0.0")
-                d_ES(d_AC, d_i) = Format(d_ES(d_AC, d_i), "0.0")
-                d_win(d_AC, d_i) = Format(d_win(d_AC, d_i), "0.000")
-                d_AH(d_AC, d_i) = Format(d_AH(d_AC, d_i), "0.0")
-                d_phi(d_AC, d_i) = Format(d_phi(d_AC, d_i), "0.0")
-                d_CV(d_AC, d_i) = Format(d_CV(d_AC, d_i), "0.000")
-                d_h(d_AC, d_i) = Format(d_h(d_AC, d_i), "0.0")
+                d_TR(Int(d_AC), d_i) = Format(d_TR(Int(d_AC), d_i), "0.0")
+                d_ES(Int(d_AC), d_i) = Format(d_ES(Int(d_AC), d_i), "0.0")
+                d_win(Int(d_AC), d_i) = Format(d_win(Int(d_AC), d_i), "0.000")
+                d_AH(Int(d_AC), d_i) = Format(d_AH(Int(d_AC), d_i), "0.0")
+                d_phi(Int(d_AC), d_i) = Format(d_phi(Int(d_AC), d_i), "0.0")
+                d_CV(Int(d_AC), d_i) = Format(d_CV(Int(d_AC), d_i), "0.000")
+                d_h(Int(d_AC), d_i) = Format(d_h(Int(d_AC), d_i), "0.0")
 
             Next d_i
-        Next d_AC
+        Next i_AC
 
-        For d_AC = d_eV To CDbl(d_eV + (d_eVi * 3)) Step d_eVi
+        For i_AC = 0 To 3
+            d_AC = d_eV + d_eVi * i_AC
 
             For i_i = 1 To 200 Step 1
                 ' The column block is picked by matching d_AC against d_eV plus 0 to 3 steps.
@@ -536,58 +542,58 @@ Partial Public Class VETH
                 If d_AC = d_eV Then
                     Sheet.Cells(i_i + 7, 3).Value = d_AC
                     Sheet.Cells(i_i + 7, 4).Value = i_i
-                    Sheet.Cells(i_i + 7, 5).Value = d_TR(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 6).Value = d_phi(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 7).Value = d_ES(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 8).Value = d_AH(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 9).Value = d_win(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 10).Value = d_CV(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 11).Value = d_h(d_AC, i_i)
+                    Sheet.Cells(i_i + 7, 5).Value = d_TR(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 6).Value = d_phi(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 7).Value = d_ES(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 8).Value = d_AH(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 9).Value = d_win(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 10).Value = d_CV(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 11).Value = d_h(Int(d_AC), i_i)
                 ElseIf d_AC = d_eV + d_eVi Then
                     Sheet.Cells(i_i + 7, 14).Value = d_AC
                     Sheet.Cells(i_i + 7, 15).Value = i_i
-                    Sheet.Cells(i_i + 7, 16).Value = d_TR(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 17).Value = d_phi(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 18).Value = d_ES(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 19).Value = d_AH(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 20).Value = d_win(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 21).Value = d_CV(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 22).Value = d_h(d_AC, i_i)
+                    Sheet.Cells(i_i + 7, 16).Value = d_TR(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 17).Value = d_phi(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 18).Value = d_ES(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 19).Value = d_AH(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 20).Value = d_win(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 21).Value = d_CV(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 22).Value = d_h(Int(d_AC), i_i)
                 ElseIf d_AC = d_eV + (d_eVi * 2) Then
 
                     Sheet.Cells(i_i + 7, 25).Value = d_AC
                     Sheet.Cells(i_i + 7, 26).Value = i_i
-                    Sheet.Cells(i_i + 7, 27).Value = d_TR(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 28).Value = d_phi(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 29).Value = d_ES(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 30).Value = d_AH(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 31).Value = d_win(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 32).Value = d_CV(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 33).Value = d_h(d_AC, i_i)
+                    Sheet.Cells(i_i + 7, 27).Value = d_TR(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 28).Value = d_phi(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 29).Value = d_ES(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 30).Value = d_AH(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 31).Value = d_win(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 32).Value = d_CV(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 33).Value = d_h(Int(d_AC), i_i)
 
                 ElseIf d_AC = d_eV + (d_eVi * 3) Then
 
                     Sheet.Cells(i_i + 7, 36).Value = d_AC
                     Sheet.Cells(i_i + 7, 37).Value = i_i
-                    Sheet.Cells(i_i + 7, 38).Value = d_TR(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 39).Value = d_phi(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 40).Value = d_ES(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 41).Value = d_AH(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 42).Value = d_win(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 43).Value = d_CV(d_AC, i_i)
-                    Sheet.Cells(i_i + 7, 44).Value = d_h(d_AC, i_i)
+                    Sheet.Cells(i_i + 7, 38).Value = d_TR(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 39).Value = d_phi(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 40).Value = d_ES(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 41).Value = d_AH(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 42).Value = d_win(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 43).Value = d_CV(Int(d_AC), i_i)
+                    Sheet.Cells(i_i + 7, 44).Value = d_h(Int(d_AC), i_i)
                 End If
 
                 ' The row whose humidity first exceeds 100 has already been written; higher
                 ' evaporation rates for this ventilation rate are left blank. d_phi has been
                 ' rounded to one decimal by this point.
-                If d_phi(d_AC, i_i) > 100 Then
+                If d_phi(Int(d_AC), i_i) > 100 Then
                     Exit For
                 End If
 
             Next i_i
 
-        Next d_AC
+        Next i_AC
 
         ' Drops the references after writing; no Quit is called, so Excel stays open with the
         ' workbook.

@@ -68,6 +68,9 @@ Partial Public Class VETH
         ElseIf RadioButton2.Checked = 庭園弾性Flag Then
             e.Graphics.DrawString("温室内吸収日射量:" & 外日射.Text & " W/m^2" & vbCrLf & "温室内純放射量:" & 純放射.Text & vbCrLf & "温室内地表伝熱量:" & 地表伝熱量.Text & " W/m^2" & vbCrLf & vbCrLf & "温室外乾球温度:" & 外乾球.Text & " ℃" & vbCrLf & "温室外湿球温度:" & 外湿球.Text & " ℃" & vbCrLf & "温室外相対湿度:" & 外相湿.Text, fontMincho, Brushes.Black, 320, 645)
         End If
+        庭園温度.Dispose()
+        fontMincho.Dispose()
+        font20.Dispose()
     End Sub
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
@@ -239,6 +242,7 @@ Partial Public Class VETH
             AC.Text = key(12)
             間隔.Text = key(13)
         Catch ex As Exception
+            FileClose()
             MsgBox("開こうとしているファイルに異常があります。" & vbCrLf & "確認してください。", MsgBoxStyle.Critical)
         End Try
 

@@ -465,7 +465,8 @@ Public Class Vent
         Dim va As Double
         ' Mass ventilation rate in kg of dry air per m² of floor per minute. The enthalpies are
         ' converted from kJ to J. Example: 2,000,000 J/min / (100 m² × 10,000 J/kg) = 2.0. Equal
-        ' inside and outside enthalpies give a Double Infinity or NaN, not an exception.
+        ' inside and outside enthalpies give a Double Infinity or NaN, not an exception, and are
+        ' rejected below with the negative rates.
         va = qrifl / (aryom * (toezy * 1000 - toezyh * 1000))
 
         '換気率算定（体積基準）
@@ -476,7 +477,7 @@ Public Class Vent
 
         'エラー処理
 
-        If va < 0 Then
+        If va < 0 Or Double.IsNaN(va) Or Double.IsInfinity(va) Then
             ' A negative rate is rejected only here, after all the psychrometric values are
             ' computed. No result box has been written yet, so the boxes keep their previous
             ' contents.
@@ -548,44 +549,50 @@ Public Class Vent
         dryi = FreeFile()                               '　フリーのファイル番号取得
         Dim rezu(14) As Object                          '  データ格納配列
         Dim atai As Integer = 0                         '　配列の添字
-        FileOpen(dryi, "VentData.ini", OpenMode.Input)  '　ファイル読込用
-        Do Until EOF(dryi) = True                       '　ファイル中の最後まで1行ずつ読み込み
-            str = LineInput(dryi)                       '　読み込んだ1行をstr変数に格納
-            rezu(atai) = str                            '　str変数をrezu(x)に格納
-            atai = atai + 1
-        Loop
+        ' Without VentData.ini, as on a first start elsewhere, the form keeps its designed inputs.
+        If Dir("VentData.ini") <> "" Then
+            FileOpen(dryi, "VentData.ini", OpenMode.Input)  '　ファイル読込用
+            Do Until EOF(dryi) = True                       '　ファイル中の最後まで1行ずつ読み込み
+                str = LineInput(dryi)                       '　読み込んだ1行をstr変数に格納
+                rezu(atai) = str                            '　str変数をrezu(x)に格納
+                atai = atai + 1
+            Loop
 
-        FileClose(dryi)                                 '　ファイルクローズ
-        床面積.Text = rezu(0)
-        被覆面積.Text = rezu(1)
-        透過率.Text = rezu(2)
-        反射率.Text = rezu(3)
-        貫流率.Text = rezu(4)
-        外乾球.Text = rezu(5)
-        外湿球.Text = rezu(6)
-        外日射.Text = rezu(7)
-        内乾球.Text = rezu(8)
-        内湿球.Text = rezu(9)
-        熱流板.Text = rezu(10)
+            FileClose(dryi)                                 '　ファイルクローズ
+            床面積.Text = rezu(0)
+            被覆面積.Text = rezu(1)
+            透過率.Text = rezu(2)
+            反射率.Text = rezu(3)
+            貫流率.Text = rezu(4)
+            外乾球.Text = rezu(5)
+            外湿球.Text = rezu(6)
+            外日射.Text = rezu(7)
+            内乾球.Text = rezu(8)
+            内湿球.Text = rezu(9)
+            熱流板.Text = rezu(10)
 
-        ' Flags are stored as "0" for checked and "1" for unchecked, and the string is compared
-        ' with an integer through late-bound conversion. For CheckBox1, "0" maps to CheckState 1.
-        If rezu(11) = 0 Then
-            RadioButton1.Checked = True
-        ElseIf rezu(11) = 1 Then
-            RadioButton1.Checked = False
-        End If
+            ' Flags are stored as "0" for checked and "1" for unchecked, and the string is compared
+            ' with an integer through late-bound conversion. For CheckBox1, "0" maps to CheckState 1.
+            If rezu(11) = 0 Then
+                RadioButton1.Checked = True
+            ElseIf rezu(11) = 1 Then
+                RadioButton1.Checked = False
+            End If
 
-        If rezu(12) = 0 Then
-            RadioButton2.Checked = True
-        ElseIf rezu(12) = 1 Then
-            RadioButton2.Checked = False
-        End If
+            If rezu(12) = 0 Then
+                RadioButton2.Checked = True
+            ElseIf rezu(12) = 1 Then
+                RadioButton2.Checked = False
+            End If
 
-        If rezu(13) = 0 Then
-            CheckBox1.CheckState = 1
-        ElseIf rezu(13) = 1 Then
-            CheckBox1.CheckState = 0
+            If rezu(13) = 0 Then
+                CheckBox1.CheckState = 1
+            ElseIf rezu(13) = 1 Then
+                CheckBox1.CheckState = 0
+            End If
+            ' The handlers of the flags set above clear 外日射 and reset 熱流板, so both are read again.
+            外日射.Text = rezu(7)
+            熱流板.Text = rezu(10)
         End If
 
         Dim sPname As String
@@ -875,6 +882,7 @@ Public Class Vent
             熱流板.Text = nb(13)
 
         Catch
+            FileClose()
             MsgBox("開こうとしているファイルに異常があります。" + vbCrLf + "確認してください。", MsgBoxStyle.Critical, )
             Exit Sub
         End Try

@@ -4,14 +4,16 @@ Public Class legend
         Dim fileno As Integer
         fileno = FreeFile()
         Dim flag As Object
-        FileOpen(fileno, "legend.ini", OpenMode.Input)
-        flag = LineInput(fileno)
-        FileClose(fileno)
-        ' legend.ini holds "0" when Top Most is on and "1" when off, as DATA.ini does.
-        If flag = 0 Then
-            CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
-        ElseIf flag = 1 Then
-            CheckBox1.CheckState = System.Windows.Forms.CheckState.Unchecked
+        If Dir("legend.ini") <> "" Then
+            FileOpen(fileno, "legend.ini", OpenMode.Input)
+            flag = LineInput(fileno)
+            FileClose(fileno)
+            ' legend.ini holds "0" when Top Most is on and "1" when off, as DATA.ini does.
+            If flag = 0 Then
+                CheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
+            ElseIf flag = 1 Then
+                CheckBox1.CheckState = System.Windows.Forms.CheckState.Unchecked
+            End If
         End If
     End Sub
 

@@ -30,6 +30,12 @@ Public Class FogTests
         ' The X axis starts at the multiple of 5 below the first curve point.
         Assert.That(chart.Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdX).ValueScale.Minimum, [Is].EqualTo(30))
         Assert.That(fg.GroupBox1.Visible And fg.GroupBox3.Visible)
+
+        ' The inside air is the driest point and its humidity, 38.6, has a fraction: the axis starts at 35.
+        Fill(fg.外乾球, 15, fg.外湿球, 10, fg.外日射, 200, fg.内乾球, 21, fg.内湿球, 13)
+        fg.Button1.PerformClick()
+        Dim x = chart.Plot.Axis(MSChart20Lib.VtChAxisId.VtChAxisIdX).ValueScale
+        Assert.That({x.Minimum, x.MajorDivision}, [Is].EqualTo({35, 13}))
     End Sub
 
     <Test>
@@ -76,6 +82,9 @@ Public Class FogTests
         Assert.That(Messages(AddressOf fg.Button4.PerformClick)(0), [Does].StartWith("目標室温が温室内全蒸発散速度 0g/m^2/min の時の室温を上回っています。"))
         fg.設定気温.Text = "24"
         Assert.That(Messages(AddressOf fg.Button4.PerformClick)(0), [Does].StartWith("目標室温における温室内相対湿度が100%を超える値となります。"))
+        fg.設定気温.Text = "31"
+        fg.蒸発比率.Text = "0"
+        Assert.That(Messages(AddressOf fg.Button4.PerformClick), [Is].EqualTo({"細霧蒸発比率の入力値を確認してください。"}))
         Assert.That(fg.噴霧量.Text, [Is].EqualTo(""))
     End Sub
 
@@ -90,6 +99,11 @@ Public Class FogTests
         fg.外日射.Text = "800"
         fg.内湿球.Text = "34"
         Assert.That(Messages(AddressOf fg.Button1.PerformClick)(0), [Does].StartWith("温室内湿球温度が温室内乾球温度を上回っています。"))
+        ' No radiation with the 85 % option gives no ventilation at all.
+        fg.内湿球.Text = "25"
+        fg.CheckBox1.Checked = True
+        fg.外日射.Text = "0"
+        Assert.That(Messages(AddressOf fg.Button1.PerformClick)(0), [Does].StartWith("換気率の算定結果がマイナスとなります。"))
         Assert.That(fg.内湿度1.Text, [Is].EqualTo("52.3 %"))
     End Sub
 
@@ -126,10 +140,12 @@ Public Class FogTests
     Public Sub InputsAreKeptAcrossCloseAndLoad()
         Dim fg As Fog = OpenFog()
         fg.設定気温.Text = "31"
+        fg.RadioButton1.Checked = True
+        fg.外日射.Text = "400"
         fg.Button3.PerformClick()
-        Assert.That(Lines("FogData.ini"), [Is].EqualTo({"100", "150", "0.70", "0.15", "5.8", "30", "22", "800", "33", "25", "0", "31", "1.00", "1", "0", "1"}))
+        Assert.That(Lines("FogData.ini"), [Is].EqualTo({"100", "150", "0.70", "0.15", "5.8", "30", "22", "400", "33", "25", "0", "31", "1.00", "0", "1", "1"}))
         Dim again As Fog = Open(Of Fog)(Function(main) main.Button1)
-        Assert.That({again.壁面積.Text, again.外日射.Text, again.設定気温.Text}, [Is].EqualTo({"150", "800", "31"}))
+        Assert.That({again.壁面積.Text, again.外日射.Text, again.設定気温.Text}, [Is].EqualTo({"150", "400", "31"}))
     End Sub
 
     <Test>

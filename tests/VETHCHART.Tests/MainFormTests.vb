@@ -19,6 +19,23 @@ Public Class MainFormTests
     End Sub
 
     <Test>
+    Public Sub FormsStartWithoutTheirIniFiles()
+        For Each ini As String In Directory.GetFiles(".", "*.ini")
+            File.Delete(ini)
+        Next
+        Dim main As New MainForm
+        main.Show()
+        main.Button1.PerformClick()
+        main.VETH.PerformClick()
+        main.Button4.PerformClick()
+        Application.OpenForms.OfType(Of Fog)().Single().MenuItem26.PerformClick()
+        Assert.That(Application.OpenForms.OfType(Of FogTime)().Count(), [Is].EqualTo(1))
+        Assert.That(main.CheckBox1.Checked Or main.TopMost, [Is].False)
+        main.Close()
+        Assert.That(Lines("DATA.ini"), [Is].EqualTo({"1"}))
+    End Sub
+
+    <Test>
     Public Sub ButtonsOpenVentFogAndVethWithTheLegendBesideTheCharts()
         Dim main As New MainForm
         main.Show()

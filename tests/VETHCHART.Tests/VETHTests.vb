@@ -30,6 +30,19 @@ Public Class VETHTests
     End Sub
 
     <Test>
+    Public Sub FractionalRatesKeepTheirOwnCurvesAndListing()
+        Dim chart As VETHCHART.VETH = OpenVeth()
+        chart.AC.Text = "2.5"
+        chart.Button1.PerformClick()
+        Assert.That(chart.TextBox1.Lines, Has.Some.EqualTo("換気率, 3.5,　蒸発散速度, 1,　相対湿度, 37,  乾球温度, 35.5"))
+        Assert.That({Data(chart.MSChart1, 1, 4), Data(chart.MSChart1, 1, 6)}, [Is].EqualTo({35.5, 34.4}).Within(0.05))
+        ' Steps of 1.2 do not add up exactly in floating point; the rates 3.4 and 4.6 are still drawn.
+        Fill(chart.AC, "1.0", chart.間隔, "1.2")
+        chart.Button1.PerformClick()
+        Assert.That({Data(chart.MSChart1, 1, 6), Data(chart.MSChart1, 1, 8)}, [Is].EqualTo({35.7, 34.3}).Within(0.05))
+    End Sub
+
+    <Test>
     Public Sub PrintedPageHoldsTheChart()
         Dim chart As VETHCHART.VETH = OpenVeth()
         chart.Button1.PerformClick()
@@ -65,6 +78,16 @@ Public Class VETHTests
         Assert.That({cell(2, 2), cell(4, 2), cell(4, 6), cell(4, 11), cell(8, 1)}, [Is].EqualTo({"温室外日射量", 800, 49.6, 63.2, 476}))
         Assert.That({cell(8, 3), cell(8, 4), cell(8, 5), cell(8, 6), cell(9, 44)}, [Is].EqualTo({1, 1, 45.2, 23.2, 68.9}))
         Assert.That({cell(6, 36), cell(7, 44)}, [Is].EqualTo({"換気率", "kJ/kg'"}))
+
+        ' Fractional rates each fill their own block: 3.5 and 4.5, then 3.6 and 4.9 from steps of 1.3.
+        chart.AC.Text = "2.5"
+        chart.Button4.PerformClick()
+        sheet = Application.OpenForms.Cast(Of Form)().Last().Controls.OfType(Of DataGridView)().Single()
+        Assert.That({cell(8, 16), cell(8, 27)}, [Is].EqualTo({35.5, 34.4}))
+        Fill(chart.AC, "1.0", chart.間隔, "1.3")
+        chart.Button4.PerformClick()
+        sheet = Application.OpenForms.Cast(Of Form)().Last().Controls.OfType(Of DataGridView)().Single()
+        Assert.That({cell(8, 25), cell(8, 36), cell(8, 38)}, [Is].EqualTo({3.6, 4.9, 34.1}))
     End Sub
 
     <Test>
@@ -81,10 +104,12 @@ Public Class VETHTests
     Public Sub InputsAreKeptAcrossCloseAndLoad()
         Dim chart As VETHCHART.VETH = OpenVeth()
         chart.AC.Text = "2.5"
+        chart.RadioButton2.Checked = True
+        chart.外日射.Text = "400"
         chart.Button2.PerformClick()
-        Assert.That(Lines("VETHData.ini"), [Is].EqualTo({"100", "150", "0.70", "0.15", "5.8", "30", "22", "800", "0", "2.5", "1.0", "0", "1", "1", "0"}))
+        Assert.That(Lines("VETHData.ini"), [Is].EqualTo({"100", "150", "0.70", "0.15", "5.8", "30", "22", "400", "0", "2.5", "1.0", "1", "0", "1", "0"}))
         Dim again As VETHCHART.VETH = Open(Of VETHCHART.VETH)(Function(main) main.VETH)
-        Assert.That({again.壁面積.Text, again.外日射.Text, again.AC.Text}, [Is].EqualTo({"150", "800", "2.5"}))
+        Assert.That({again.壁面積.Text, again.外日射.Text, again.AC.Text}, [Is].EqualTo({"150", "400", "2.5"}))
     End Sub
 
     <Test>

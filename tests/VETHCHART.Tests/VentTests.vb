@@ -58,11 +58,13 @@ Public Class VentTests
     Public Sub InputsAreKeptAcrossCloseAndLoad()
         Dim vnt As Vent = OpenVent()
         vnt.CheckBox1.Checked = True
+        vnt.RadioButton1.Checked = True
+        vnt.外日射.Text = "400"
         vnt.Button3.PerformClick()
-        Assert.That(Lines("VentData.ini"), [Is].EqualTo({"100", "150", "0.70", "0.15", "5.8", "30", "22", "800", "33", "25", "0", "1", "0", "0"}))
+        Assert.That(Lines("VentData.ini"), [Is].EqualTo({"100", "150", "0.70", "0.15", "5.8", "30", "22", "400", "33", "25", "0", "0", "1", "0"}))
         Dim again As Vent = Open(Of Vent)(Function(main) main.Button4)
         Assert.That({again.被覆面積.Text, again.外日射.Text, again.内湿球.Text, again.CheckBox1.Checked.ToString()},
-                    [Is].EqualTo({"150", "800", "25", "True"}))
+                    [Is].EqualTo({"150", "400", "25", "True"}))
     End Sub
 
     <Test>
