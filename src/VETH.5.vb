@@ -293,7 +293,7 @@ Partial Public Class VETH
                 For n = 0 To 3
                     i = Ac1 + cp * n
                     For j = 1 To 200
-                        ' For j = 1 the previous cell RH0(Int(i), 0) is never written and stays 0,
+                        ' For j = 1 the previous cell RH0(i, 0) is never written and stays 0,
                         ' so the first point is never replaced. From the second consecutive
                         ' point above 100 % onward, each cell copies its already-replaced
                         ' predecessor, so the curve stays at the first point that went over
