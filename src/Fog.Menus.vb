@@ -6,10 +6,6 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class Fog
 	Inherits System.Windows.Forms.Form
 
-#Region "Windows フォーム デザイナで生成されたコード "
-    
-#End Region 
-	
     ''' <summary>
     ''' Writes the current inputs to FogData.ini and then closes the form. The relative path
     ''' resolves against the current working directory, and OpenMode.Output replaces any earlier

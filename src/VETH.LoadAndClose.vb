@@ -6,10 +6,6 @@ Imports System.Drawing.Text
 Partial Public Class VETH
     Inherits System.Windows.Forms.Form
 
-#Region " Windows フォーム デザイナーで生成されたコード "
-
-#End Region
-
     Private Sub VETH_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim f As Integer = FreeFile()
         ' Holds up to 16 lines, indices 0 to 15; a 17th line in the file would index past the
