@@ -38,19 +38,10 @@ Partial Public Class VETH
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim 庭園弾性Flag As Boolean = True
-        Dim 外乾値 As Object
-        Dim 外相湿値 As Object
-
-        Dim 室内純放射値 As Object = 室内純放射.Text
-        外乾値 = 外乾.Text
-        Dim 庭園温度 As Object
-        Dim 外湿値 As Object = 外湿.Text
-        外相湿値 = 外相湿.Text
-
-        庭園温度 = New Bitmap(MSChart1.Width, MSChart1.Height)
-        MSChart1.DrawToBitmap(庭園温度, MSChart1.ClientRectangle)
-        e.Graphics.DrawImage(庭園温度, 100, 100)
+        Dim RadioFlag As Boolean = True
+        Dim bmp As New Bitmap(MSChart1.Width, MSChart1.Height)
+        MSChart1.DrawToBitmap(bmp, MSChart1.ClientRectangle)
+        e.Graphics.DrawImage(bmp, 100, 100)
         Dim fontMincho As New Font("MS 明朝", 10)
         Dim font20 As New Font("MS ゴシック", 14)
 
@@ -63,12 +54,12 @@ Partial Public Class VETH
         ' The flag is always True, so this only tests Checked. RadioButton1 labels the solar value
         ' as outside radiation and RadioButton2 as radiation absorbed inside; if neither is
         ' checked, the environment block is not printed.
-        If RadioButton1.Checked = 庭園弾性Flag Then
+        If RadioButton1.Checked = RadioFlag Then
             e.Graphics.DrawString("温室外日射量:" & 外日射.Text & " W/m^2" & vbCrLf & "温室内純放射量:" & 純放射.Text & vbCrLf & "温室内地表伝熱量:" & 地表伝熱量.Text & " W/m^2" & vbCrLf & vbCrLf & "温室外乾球温度:" & 外乾球.Text & " ℃" & vbCrLf & "温室外湿球温度:" & 外湿球.Text & " ℃" & vbCrLf & "温室外相対湿度:" & 外相湿.Text, fontMincho, Brushes.Black, 320, 645)
-        ElseIf RadioButton2.Checked = 庭園弾性Flag Then
+        ElseIf RadioButton2.Checked = RadioFlag Then
             e.Graphics.DrawString("温室内吸収日射量:" & 外日射.Text & " W/m^2" & vbCrLf & "温室内純放射量:" & 純放射.Text & vbCrLf & "温室内地表伝熱量:" & 地表伝熱量.Text & " W/m^2" & vbCrLf & vbCrLf & "温室外乾球温度:" & 外乾球.Text & " ℃" & vbCrLf & "温室外湿球温度:" & 外湿球.Text & " ℃" & vbCrLf & "温室外相対湿度:" & 外相湿.Text, fontMincho, Brushes.Black, 320, 645)
         End If
-        庭園温度.Dispose()
+        bmp.Dispose()
         fontMincho.Dispose()
         font20.Dispose()
     End Sub
