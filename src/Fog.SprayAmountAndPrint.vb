@@ -361,8 +361,6 @@ Partial Public Class Fog
                 dou44 = dou45 - dou42
                 dou40 = dou44 / dou15
 
-                'STEP 5
-
                 dou17 = Math.Exp(1.809378 + (0.07266115 * dou33) + (-0.0003003879 * dou33 ^ 2) + (0.000001181765 * dou33 ^ 3) + (-0.000000003863083 * dou33 ^ 4))
                 If dou17 < 0 Then
                     dou17 = 0
