@@ -23,37 +23,37 @@ Inherits System.Windows.Forms.Form
 
         '「確認」未入力時
         If IsNumeric(床面積.Text) = False Then
-            MsgBox("床面積の入力値を確認してください", 16)
+            MsgBox("床面積の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If IsNumeric(壁面積.Text) = False Then
-            MsgBox("被覆面積の入力値を確認してください", 16)
+            MsgBox("被覆面積の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If IsNumeric(透過率.Text) = False Then
-            MsgBox("日射透過率の入力値を確認してください", 16)
+            MsgBox("日射透過率の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If IsNumeric(反射率.Text) = False Then
-            MsgBox("床面日射反射率の入力値を確認してください", 16)
+            MsgBox("床面日射反射率の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If IsNumeric(貫流率.Text) = False Then
-            MsgBox("熱貫流率の入力値を確認してください", 16)
+            MsgBox("熱貫流率の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If IsNumeric(外乾球.Text) = False Then
-            MsgBox("温室外乾球温度の入力値を確認してください", 16)
+            MsgBox("温室外乾球温度の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If IsNumeric(外湿球.Text) = False Then
-            MsgBox("温室外湿球温度の入力値を確認してください", 16)
+            MsgBox("温室外湿球温度の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
@@ -61,27 +61,27 @@ Inherits System.Windows.Forms.Form
         ' If neither option button is checked, the handler exits without a message.
         If IsNumeric(外日射.Text) = False Then
             If RadioButton2.Checked() = [ON] Then
-                MsgBox("温室外日射量の入力値を確認してください", 16)
+                MsgBox("温室外日射量の入力値を確認してください", MsgBoxStyle.Critical)
                 Exit Sub
             ElseIf RadioButton1.Checked() = [ON] Then
-                MsgBox("温室内吸収日射量の入力値を確認してください", 16)
+                MsgBox("温室内吸収日射量の入力値を確認してください", MsgBoxStyle.Critical)
                 Exit Sub
             End If
             Exit Sub
         End If
 
         If IsNumeric(内乾球.Text) = False Then
-            MsgBox("温室内乾球温度の入力値を確認してください", 16)
+            MsgBox("温室内乾球温度の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If IsNumeric(内湿球.Text) = False Then
-            MsgBox("温室内湿球温度の入力値を確認してください", 16)
+            MsgBox("温室内湿球温度の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If IsNumeric(熱流板.Text) = False Then
-            MsgBox("地表伝熱量の入力値を確認してください", 16)
+            MsgBox("地表伝熱量の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
@@ -101,17 +101,17 @@ Inherits System.Windows.Forms.Form
         ' q divides the ventilation rate and the w/q ratio, and the next check requires w to be at
         ' least q.
         If q <= 0 Then
-            MsgBox("床面積の入力値を確認してください。", 16)
+            MsgBox("床面積の入力値を確認してください。", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf w <= 0 Then
-            MsgBox("被覆面積の入力値を確認してください。", 16)
+            MsgBox("被覆面積の入力値を確認してください。", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         '床面積が被覆面積を上回った場合の処理
         If q > w Then
             MsgBox("床面積が被覆面積を上回っています。" & vbNewLine & _
-                   "入力値を確認してください。", 16)
+                   "入力値を確認してください。", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
@@ -120,7 +120,7 @@ Inherits System.Windows.Forms.Form
             ' Transmittance and reflectance are only used when the input is outdoor radiation.
             ' With RadioButton1 the value is already absorbed radiation, and l and m are ignored.
             If l < 0 Or l > 1 Then
-                MsgBox("日射透過率の入力値を確認してください", 16)
+                MsgBox("日射透過率の入力値を確認してください", MsgBoxStyle.Critical)
                 Exit Sub
             End If
         End If
@@ -128,33 +128,33 @@ Inherits System.Windows.Forms.Form
         '反射率
         If RadioButton2.Checked() = [ON] Then
             If m < 0 Or m > 1 Then
-                MsgBox("床面日射反射率の入力値を確認してください", 16)
+                MsgBox("床面日射反射率の入力値を確認してください", MsgBoxStyle.Critical)
                 Exit Sub
             End If
         End If
 
         '熱貫流率
         If n < 0 Then
-            MsgBox("熱貫流率の入力値を確認してください。", 16)
+            MsgBox("熱貫流率の入力値を確認してください。", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If RadioButton2.Checked() = [ON] Then
             If j < 0 Then
-                MsgBox("温室外日射量の入力値を確認してください", 16)
+                MsgBox("温室外日射量の入力値を確認してください", MsgBoxStyle.Critical)
                 Exit Sub
             ElseIf j > 2000 Then
                 MsgBox("温室外日射量2000W/m^2以上は算定できません。" & vbNewLine & _
-                           "入力値を変更してください。", 16)
+                           "入力値を変更してください。", MsgBoxStyle.Critical)
                 Exit Sub
             End If
         ElseIf RadioButton1.Checked() = [ON] Then
             If j < 0 Then
-                MsgBox("温室内吸収日射量の入力値を確認してください", 16)
+                MsgBox("温室内吸収日射量の入力値を確認してください", MsgBoxStyle.Critical)
                 Exit Sub
             ElseIf j > 2000 Then
                 MsgBox("温室内吸収日射量2000W/m^2以上は算定できません。" & vbNewLine & _
-                           "入力値を変更してください。", 16)
+                           "入力値を変更してください。", MsgBoxStyle.Critical)
                 Exit Sub
             End If
         End If
@@ -163,56 +163,56 @@ Inherits System.Windows.Forms.Form
         '湿球が乾球を上回ったとき
         If h < eb Then
             MsgBox("温室外湿球温度が温室外乾球温度を上回っています。" & vbNewLine & _
-                   "入力値を確認してください。", 16)
+                   "入力値を確認してください。", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf h > 100 Then
             MsgBox("乾球温度100℃以上は算定できません。" & vbNewLine & _
-                   "入力値を変更してください。", 16)
+                   "入力値を変更してください。", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf h < -10 Then
             MsgBox("乾球温度-10℃以下は算定できません。" & vbNewLine & _
-                       "入力値を変更してください。", 16)
+                       "入力値を変更してください。", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf eb > 100 Then
             MsgBox("湿球温度100℃以上は算定できません。" & vbNewLine & _
-                   "入力値を変更してください。", 16)
+                   "入力値を変更してください。", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf eb < -10 Then
             MsgBox("湿球温度-10℃以下は算定できません。" & vbNewLine & _
-                       "入力値を変更してください。", 16)
+                       "入力値を変更してください。", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         If t < ta Then
             MsgBox("温室内湿球温度が温室内乾球温度を上回っています。" & vbNewLine & _
-                   "入力値を確認してください。", 16)
+                   "入力値を確認してください。", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf t > 100 Then
             MsgBox("乾球温度100℃以上は算定できません。" & vbNewLine & _
-                   "入力値を変更してください。", 16)
+                   "入力値を変更してください。", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf t < -10 Then
             MsgBox("乾球温度-10℃以下は算定できません。" & vbNewLine & _
-                       "入力値を変更してください。", 16)
+                       "入力値を変更してください。", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf ta > 100 Then
             MsgBox("湿球温度100℃以上は算定できません。" & vbNewLine & _
-                   "入力値を変更してください。", 16)
+                   "入力値を変更してください。", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf ta < -10 Then
             MsgBox("湿球温度-10℃以下は算定できません。" & vbNewLine & _
-                       "入力値を変更してください。", 16)
+                       "入力値を変更してください。", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
         '地表伝熱量
         If 熱流板.Text < -100 Then
             MsgBox("地表伝熱量-100W/m^2以下は算定できません。" & vbNewLine & _
-                   "入力値を変更してください。", 16)
+                   "入力値を変更してください。", MsgBoxStyle.Critical)
             Exit Sub
         ElseIf 熱流板.Text > 300 Then
             MsgBox("地表伝熱量300W/m^2以上は算定できません。" & vbNewLine & _
-                   "入力値を変更してください。", 16)
+                   "入力値を変更してください。", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
@@ -330,7 +330,7 @@ Inherits System.Windows.Forms.Form
             ' This is reached when s is negative or when indoor enthalpy is below outdoor, and when
             ' s is zero or the enthalpies are equal, which leave the humidity below undefined.
             MsgBox("換気率の算定結果がマイナスとなります。" & vbNewLine & _
-                   "入力値を変更してください。", 16)
+                   "入力値を変更してください。", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
@@ -420,7 +420,7 @@ Inherits System.Windows.Forms.Form
         End If
         ' This is only a notice; the handler carries on and shows the results.
         If g < 0 Then
-            MsgBox("温室内空気絶対湿度が、温室外空気絶対湿度より低いため、" & vbNewLine & "現室内空気の温室内全蒸発散速度がマイナスとなります。", 64)
+            MsgBox("温室内空気絶対湿度が、温室外空気絶対湿度より低いため、" & vbNewLine & "現室内空気の温室内全蒸発散速度がマイナスとなります。", MsgBoxStyle.Information)
         End If
 
         ' The curve reads Rh at the indoor temperature t, so adding f = R − Rh to every point

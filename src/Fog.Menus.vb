@@ -368,7 +368,7 @@ Partial Public Class Fog
             ' assigned before the failure keep their new values. A file left open by a failed read
             ' is closed.
             FileClose()
-            MsgBox("開こうとしているファイルに異常があります。" + vbCrLf + "確認してください。", 16)
+            MsgBox("開こうとしているファイルに異常があります。" + vbCrLf + "確認してください。", MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -56,9 +56,9 @@ Public Class MainForm
         fileno2 = FreeFile()
         FileOpen(fileno2, "DATA.ini", OpenMode.Output)
         ' An Indeterminate box writes nothing, leaving DATA.ini empty.
-        If CheckBox1.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Checked Then
             PrintLine(fileno2, "0")
-        ElseIf CheckBox1.CheckState = 0 Then
+        ElseIf CheckBox1.CheckState = CheckState.Unchecked Then
             PrintLine(fileno2, "1")
         End If
         FileClose(fileno2)
@@ -91,9 +91,9 @@ Public Class MainForm
         ' End does not raise Closed, so the setting is saved here first, in the same format as
         ' MainForm_Closed.
         FileOpen(fileno2, "DATA.ini", OpenMode.Output)
-        If CheckBox1.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Checked Then
             PrintLine(fileno2, "0")
-        ElseIf CheckBox1.CheckState = 0 Then
+        ElseIf CheckBox1.CheckState = CheckState.Unchecked Then
             PrintLine(fileno2, "1")
         End If
         FileClose(fileno2)
@@ -101,9 +101,9 @@ Public Class MainForm
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
-        If CheckBox1.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Checked Then
             Me.TopMost = True
-        ElseIf CheckBox1.CheckState = 0 Then
+        ElseIf CheckBox1.CheckState = CheckState.Unchecked Then
             Me.TopMost = False
         End If
     End Sub

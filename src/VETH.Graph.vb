@@ -5,8 +5,7 @@ Partial Public Class VETH
     ''' Validates the inputs and computes the outside air state. Then, for four ventilation
     ''' rates (Ac1, Ac1 + cp, Ac1 + 2cp, Ac1 + 3cp) and evaporation rates 1 to 200, it computes
     ''' indoor dry-bulb temperature and relative humidity, charts them and lists them in
-    ''' TextBox1. Each check exits at its first failure with one critical-icon message (style
-    ''' 16).
+    ''' TextBox1. Each check exits at its first failure with one critical-icon message.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         ' This is always True, so comparing Checked with it is the same as testing Checked.
@@ -24,31 +23,31 @@ Partial Public Class VETH
 
         '基本入力データ 数値チェック エラーメッセージ
         If IsNumeric(床面積.Text) = False Then
-            MsgBox("床面積の入力値を確認してください", 16)
+            MsgBox("床面積の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
         If IsNumeric(壁面積.Text) = False Then
-            MsgBox("被覆面積の入力値を確認してください", 16)
+            MsgBox("被覆面積の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
         If IsNumeric(透過率.Text) = False Then
-            MsgBox("日射透過率の入力値を確認してください", 16)
+            MsgBox("日射透過率の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
         If IsNumeric(反射率.Text) = False Then
-            MsgBox("床面日射反射率の入力値を確認してください", 16)
+            MsgBox("床面日射反射率の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
         If IsNumeric(熱貫流率.Text) = False Then
-            MsgBox("熱貫流率の入力値を確認してください", 16)
+            MsgBox("熱貫流率の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
         If IsNumeric(外乾球.Text) = False Then
-            MsgBox("温室外乾球温度の入力値を確認してください", 16)
+            MsgBox("温室外乾球温度の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
         If IsNumeric(外湿球.Text) = False Then
-            MsgBox("温室外湿球温度の入力値を確認してください", 16)
+            MsgBox("温室外湿球温度の入力値を確認してください", MsgBoxStyle.Critical)
             Exit Sub
         End If
 
@@ -57,23 +56,23 @@ Partial Public Class VETH
         ' no message.
         If IsNumeric(外日射.Text) = False Then
             If RadioButton1.Checked = sheetcheck Then
-                MsgBox("温室外日射量の入力値を確認してください", 16)
+                MsgBox("温室外日射量の入力値を確認してください", MsgBoxStyle.Critical)
                 Exit Sub
             ElseIf RadioButton2.Checked = sheetcheck Then
-                MsgBox("温室内吸収日射量の入力値を確認してください", 16)
+                MsgBox("温室内吸収日射量の入力値を確認してください", MsgBoxStyle.Critical)
                 Exit Sub
             End If
         Else
             If IsNumeric(地表伝熱量.Text) = False Then
-                MsgBox("地表伝熱量の入力値を確認してください", 16)
+                MsgBox("地表伝熱量の入力値を確認してください", MsgBoxStyle.Critical)
                 Exit Sub
             End If
             If IsNumeric(AC.Text) = False Then
-                MsgBox("換気率初期値の入力値を確認してください", 16)
+                MsgBox("換気率初期値の入力値を確認してください", MsgBoxStyle.Critical)
                 Exit Sub
             End If
             If IsNumeric(間隔.Text) = False Then
-                MsgBox("換気率算定間隔の入力値を確認してください", 16)
+                MsgBox("換気率算定間隔の入力値を確認してください", MsgBoxStyle.Critical)
                 Exit Sub
             End If
 
@@ -94,88 +93,88 @@ Partial Public Class VETH
 
             ' This parses as (Af > 0) = False, so zero and negative areas are rejected.
             If Af > 0 = False Then
-                MsgBox("床面積の入力値を確認してください。", 16)
+                MsgBox("床面積の入力値を確認してください。", MsgBoxStyle.Critical)
                 Exit Sub
             ElseIf Av > 0 = False Then
-                MsgBox("被覆面積の入力値を確認してください。", 16)
+                MsgBox("被覆面積の入力値を確認してください。", MsgBoxStyle.Critical)
                 Exit Sub
             End If
             If RadioButton4.Checked = sheetcheck Then
                 If Af > Av Then
-                    MsgBox("床面積が被覆面積を上回っています。" + vbCrLf + "入力値を確認してください。", 16)
+                    MsgBox("床面積が被覆面積を上回っています。" + vbCrLf + "入力値を確認してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
             End If
             If RadioButton3.Checked = sheetcheck Then
                 If Af < 1 Then
-                    MsgBox("被覆面積／床面積比の入力値を確認してください。", 16)
+                    MsgBox("被覆面積／床面積比の入力値を確認してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
             End If
             If RadioButton1.Checked = sheetcheck Then
                 If tline < 0 Or tline > 1 Then
-                    MsgBox("日射透過率の入力値を確認してください。", 16)
+                    MsgBox("日射透過率の入力値を確認してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 ElseIf rline < 0 Or rline > 1 Then
-                    MsgBox("床面日射反射率の入力値を確認してください。", 16)
+                    MsgBox("床面日射反射率の入力値を確認してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
             End If
             If 熱貫流率.Text < 0 Then
-                MsgBox("熱貫流率の入力値を確認してください。", 16)
+                MsgBox("熱貫流率の入力値を確認してください。", MsgBoxStyle.Critical)
                 Exit Sub
             ElseIf hc < ave Then
-                MsgBox("湿球温度が乾球温度を上回っています。" + vbCrLf + "入力値を確認してください。", 16)
+                MsgBox("湿球温度が乾球温度を上回っています。" + vbCrLf + "入力値を確認してください。", MsgBoxStyle.Critical)
                 Exit Sub
             ElseIf hc > 100 Then
-                MsgBox("乾球温度100℃以上は算定できません。" + vbCrLf + "入力値を変更してください。", 16)
+                MsgBox("乾球温度100℃以上は算定できません。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                 Exit Sub
             ElseIf hc < -10 Then
-                MsgBox("乾球温度-10℃以下は算定できません。" + vbCrLf + "入力値を変更してください。", 16)
+                MsgBox("乾球温度-10℃以下は算定できません。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                 Exit Sub
             ElseIf ave > 100 Then
-                MsgBox("湿球温度100℃以上は算定できません。" + vbCrLf + "入力値を変更してください。", 16)
+                MsgBox("湿球温度100℃以上は算定できません。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                 Exit Sub
             ElseIf ave < -10 Then
-                MsgBox("湿球温度-10℃以下は算定できません。" + vbCrLf + "入力値を変更してください。", 16)
+                MsgBox("湿球温度-10℃以下は算定できません。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                 Exit Sub
             End If
             ' The calculation continues only for 0 <= S <= 2000. Outside that range the method
             ' ends, silently when neither RadioButton1 nor RadioButton2 is checked.
             If S < 0 Then
                 If RadioButton1.Checked = sheetcheck Then
-                    MsgBox("温室外日射量の入力値を確認してください", 16)
+                    MsgBox("温室外日射量の入力値を確認してください", MsgBoxStyle.Critical)
                     Exit Sub
                 ElseIf RadioButton2.Checked = sheetcheck Then
-                    MsgBox("温室内吸収日射量の入力値を確認してください", 16)
+                    MsgBox("温室内吸収日射量の入力値を確認してください", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
             ElseIf S > 2000 Then
                 If RadioButton1.Checked = sheetcheck Then
-                    MsgBox("温室外日射量2000W/m^2以上は算定できません。" + vbCrLf + "入力値を変更してください。", 16)
+                    MsgBox("温室外日射量2000W/m^2以上は算定できません。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 ElseIf RadioButton2.Checked = sheetcheck Then
-                    MsgBox("温室内吸収日射量2000W/m^2以上は算定できません。" + vbCrLf + "入力値を変更してください。", 16)
+                    MsgBox("温室内吸収日射量2000W/m^2以上は算定できません。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
             Else
                 If 地表伝熱量.Text < -100 Then
-                    MsgBox("地表伝熱量-100W/m^2以下は算定できません。" + vbCrLf + "入力値を変更してください。", 16)
+                    MsgBox("地表伝熱量-100W/m^2以下は算定できません。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 ElseIf 地表伝熱量.Text > 300 Then
-                    MsgBox("地表伝熱量300W/m^2以上は算定できません。" + vbCrLf + "入力値を変更してください。", 16)
+                    MsgBox("地表伝熱量300W/m^2以上は算定できません。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 ElseIf Ac1 < 1 Then
-                    MsgBox("換気率初期値 1 m^3/m^2/min 以下は算定できません。" + vbCrLf + "入力値を変更してください。", 16)
+                    MsgBox("換気率初期値 1 m^3/m^2/min 以下は算定できません。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 ElseIf Ac1 > 10 Then
-                    MsgBox("換気率初期値 10 m^3/m^2/min 以上は算定できません。" + vbCrLf + "入力値を変更してください。", 16)
+                    MsgBox("換気率初期値 10 m^3/m^2/min 以上は算定できません。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 ElseIf cp > 4 Then
-                    MsgBox("換気率算定間隔は最大で4.0です。" + vbCrLf + "入力値を変更してください。", 16)
+                    MsgBox("換気率算定間隔は最大で4.0です。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 ElseIf cp < 1 Then
-                    MsgBox("換気率算定間隔は最小で1.0です。" + vbCrLf + "入力値を変更してください。", 16)
+                    MsgBox("換気率算定間隔は最小で1.0です。" + vbCrLf + "入力値を変更してください。", MsgBoxStyle.Critical)
                     Exit Sub
                 End If
 

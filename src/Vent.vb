@@ -78,7 +78,7 @@ Public Class Vent
     'CheckBox1チェック時の動作
     Private Sub CheckBox1_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
 
-        If CheckBox1.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Checked Then
             ' When checked, ventilation heat is 85 % of the absorbed radiation, so the ground flux
             ' input is hidden. Its text is reset to "0" in both branches, so the numeric check and
             ' the -100..300 check in Button1_Click still pass while it is hidden.
@@ -87,7 +87,7 @@ Public Class Vent
             Label24.Visible = False
             Label23.Visible = False
             熱流板.Text = "0"
-        ElseIf CheckBox1.CheckState = 0 Then
+        ElseIf CheckBox1.CheckState = CheckState.Unchecked Then
             Label17.Visible = True
             熱流板.Visible = True
             Label23.Visible = True
@@ -446,11 +446,11 @@ Public Class Vent
         End If
 
         Dim qrifl As Double
-        If CheckBox1.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Checked Then
             ' Ventilation heat is taken as 85 % of the absorbed radiation, and ground flux and
             ' cover transmission are left out. Example: 2,856,000 × 0.85 = 2,427,600 J/min.
             qrifl = qrida * 0.85
-        ElseIf CheckBox1.CheckState = 0 Then
+        ElseIf CheckBox1.CheckState = CheckState.Unchecked Then
             ' Ground heat flux is positive toward the ground, as Label23 states, so a positive
             ' value leaves less heat to be removed by ventilation.
             attl1 = qrifl1 * aryom * 60
@@ -586,9 +586,9 @@ Public Class Vent
             End If
 
             If rezu(13) = 0 Then
-                CheckBox1.CheckState = 1
+                CheckBox1.CheckState = CheckState.Checked
             ElseIf rezu(13) = 1 Then
-                CheckBox1.CheckState = 0
+                CheckBox1.CheckState = CheckState.Unchecked
             End If
             ' The handlers of the flags set above clear 外日射 and reset 熱流板, so both are read again.
             外日射.Text = rezu(7)
@@ -706,9 +706,9 @@ Public Class Vent
         End If
 
         '8
-        If CheckBox1.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Checked Then
             PrintLine(dwi, "0")
-        ElseIf CheckBox1.CheckState = 0 Then
+        ElseIf CheckBox1.CheckState = CheckState.Unchecked Then
             PrintLine(dwi, "1")
         End If
 
@@ -797,9 +797,9 @@ Public Class Vent
         End If
 
         '8
-        If CheckBox1.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Checked Then
             PrintLine(dwi, "0")
-        ElseIf CheckBox1.CheckState = 0 Then
+        ElseIf CheckBox1.CheckState = CheckState.Unchecked Then
             PrintLine(dwi, "1")
         End If
 
@@ -815,9 +815,9 @@ Public Class Vent
     Private Sub CheckBox2_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged
         ' Both CheckBox2 and the View menu items set TopMost. The menu handlers set CheckState,
         ' which raises this handler, and it sets TopMost to the same value.
-        If CheckBox2.CheckState = 1 Then    'のチェックがついていいる場合
+        If CheckBox2.CheckState = CheckState.Checked Then    'のチェックがついていいる場合
             TopMost = True                  '最前面に表示
-        ElseIf CheckBox2.CheckState = 0 Then   'のチェックがついていない場合
+        ElseIf CheckBox2.CheckState = CheckState.Unchecked Then   'のチェックがついていない場合
             TopMost = False                 '最前面に表示を解除
         End If
     End Sub
@@ -863,9 +863,9 @@ Public Class Vent
             End If
 
             If nb(2) = 0 Then
-                CheckBox1.CheckState = 1
+                CheckBox1.CheckState = CheckState.Checked
             ElseIf nb(2) = 1 Then
-                CheckBox1.CheckState = 0
+                CheckBox1.CheckState = CheckState.Unchecked
             End If
 
 
@@ -913,9 +913,9 @@ Public Class Vent
             PrintLine(dwi, "1")
         End If
 
-        If CheckBox1.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Checked Then
             PrintLine(dwi, "0")
-        ElseIf CheckBox1.CheckState = 0 Then
+        ElseIf CheckBox1.CheckState = CheckState.Unchecked Then
             PrintLine(dwi, "1")
         End If
 
@@ -1053,9 +1053,9 @@ Public Class Vent
         End If
 
         '8
-        If CheckBox1.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Checked Then
             PrintLine(dwi, "0")
-        ElseIf CheckBox1.CheckState = 0 Then
+        ElseIf CheckBox1.CheckState = CheckState.Unchecked Then
             PrintLine(dwi, "1")
         End If
 
@@ -1152,7 +1152,7 @@ Public Class Vent
         MenuItem21.Checked = True       '常に手前に表示
         MenuItem20.Checked = False      '手前に表示を解除
         TopMost = True                  '最前面に表示 
-        CheckBox2.CheckState = 1        'のチェックを入れる
+        CheckBox2.CheckState = CheckState.Checked        'のチェックを入れる
     End Sub
 
 
@@ -1160,7 +1160,7 @@ Public Class Vent
         MenuItem21.Checked = False      '常に手前に表示
         MenuItem20.Checked = True       '手前に表示を解除
         TopMost = False                 '最前面に表示を解除 
-        CheckBox2.CheckState = 0        'のチェックを外す
+        CheckBox2.CheckState = CheckState.Unchecked        'のチェックを外す
     End Sub
 
     Private Sub MenuItem18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem18.Click

@@ -21,18 +21,18 @@ Public Class legend
         Dim fileno2 As Integer
         fileno2 = FreeFile()
         FileOpen(fileno2, "legend.ini", OpenMode.Output)
-        If CheckBox1.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Checked Then
             PrintLine(fileno2, "0")
-        ElseIf CheckBox1.CheckState = 0 Then
+        ElseIf CheckBox1.CheckState = CheckState.Unchecked Then
             PrintLine(fileno2, "1")
         End If
         FileClose(fileno2)
     End Sub
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
-        If CheckBox1.CheckState = 1 Then
+        If CheckBox1.CheckState = CheckState.Checked Then
             Me.TopMost = True
-        ElseIf CheckBox1.CheckState = 0 Then
+        ElseIf CheckBox1.CheckState = CheckState.Unchecked Then
             Me.TopMost = False
         End If
     End Sub
